@@ -1,0 +1,53 @@
+Partial Class MainSongBookDataForm
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents MainSongBookDataForm_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents MainSongBookDataForm_Fill_Panel_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents MainStatusBar As Infragistics.Win.UltraWinStatusBar.UltraStatusBar
+    Friend WithEvents MainTabControl As Infragistics.Win.UltraWinTabControl.UltraTabControl
+    Friend WithEvents MainTabSharedControlsPage As Infragistics.Win.UltraWinTabControl.UltraTabSharedControlsPage
+    Friend WithEvents DiscViewTabPageControl As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents SongViewTabPageControl As Infragistics.Win.UltraWinTabControl.UltraTabPageControl
+    Friend WithEvents DiscViewGridBagLayoutPanel As Infragistics.Win.Misc.UltraGridBagLayoutPanel
+    Friend WithEvents SongsByDiscGroupBox As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents DiscHeaderGroupBox As Infragistics.Win.Misc.UltraGroupBox
+    Friend WithEvents DiscInformationTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents UltraLabel2 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraLabel3 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents DiscNumberTextBox As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents AlbumTextBox As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents DateAddedTextBox As Infragistics.Win.UltraWinEditors.UltraDateTimeEditor
+    Friend WithEvents UltraLabel4 As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents RemarksTextBox As Infragistics.Win.UltraWinEditors.UltraTextEditor
+    Friend WithEvents TableLayoutPanel4 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents SongsUltraGrid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents AllSongsUltraGrid As Infragistics.Win.UltraWinGrid.UltraGrid
+    Friend WithEvents _MainSongBookDataForm_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents MainUltraToolbarsManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _MainSongBookDataForm_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _MainSongBookDataForm_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _MainSongBookDataForm_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents DiscViewGridBagLayoutPanel_Fill_Panel As System.Windows.Forms.Panel
+    Friend WithEvents _DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Left As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents DiscViewUltraToolbarsManager As Infragistics.Win.UltraWinToolbars.UltraToolbarsManager
+    Friend WithEvents _DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Right As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Top As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents _DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Bottom As Infragistics.Win.UltraWinToolbars.UltraToolbarsDockArea
+    Friend WithEvents DiscViewTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
+    Friend WithEvents DiscsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SongsByDiscBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SongsBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents GenreBindingSource As System.Windows.Forms.BindingSource
+    Friend WithEvents SongBookOpenFileDialog As System.Windows.Forms.OpenFileDialog
+    Friend WithEvents SongBookSaveFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents ExportToCSVBackgroundWorker As System.ComponentModel.BackgroundWorker
+    Friend WithEvents ExportToCSVFileDialog As System.Windows.Forms.SaveFileDialog
+    Friend WithEvents StatusMessageTimer As System.Windows.Forms.Timer
+    Friend WithEvents AutoSaveTimer As System.Windows.Forms.Timer
+    Friend WithEvents TrialVersionTimer As System.Windows.Forms.Timer
+    Friend WithEvents HelpProvider As System.Windows.Forms.HelpProvider
+    Friend WithEvents SearchHelpTimer As System.Windows.Forms.Timer
+    Friend WithEvents DiscNumberLabel As Infragistics.Win.Misc.UltraLabel
+    Friend WithEvents UltraToolTipManager As Infragistics.Win.UltraWinToolTip.UltraToolTipManager
+End Class

@@ -1,0 +1,2 @@
+Partial Class CddbSourcesDataSet
+End Class

@@ -1,0 +1,5 @@
+<CLSCompliant(True)> Public Enum SongBookDisplayStyle
+    Normal
+    Uppercase
+    Lowercase
+End Enum
