@@ -143,7 +143,6 @@ Partial Class TipsForm
         Me.TipsBindingSource.DataMember = "Tips"
         Me.TipsBindingSource.DataSource = GetType(SyviRix.ApplicationFramework.ApplicationTips.TipsDataSet)
         Me.TipsBindingSource.Filter = "ISNULL(LastDisplayedDate,#1/1/1900#) = #1/1/1900#"
-        Me.TipsBindingSource.Sort = "DisplayOrder ASC"
         '
         'TipContentRichTextBox
         '

@@ -88,7 +88,7 @@ Friend Class TipsForm
                 ' Binding makes the first row current and raises CurrentChanged; the flag keeps
                 ' that row, which the user may never see, out of the shown list.
                 _SuppressMarkingTipAsRead = True
-                TipsBindingSource.DataSource = _Data
+                BindTips()
                 _SuppressMarkingTipAsRead = False
 
                 Dim Generator As New Random()
@@ -104,10 +104,19 @@ Friend Class TipsForm
             Case TipDisplayMethod.Normal
                 ' Not suppressed, so CurrentChanged records the first unread tip in DisplayOrder
                 ' and sets the buttons.
-                TipsBindingSource.DataSource = _Data
+                BindTips()
 
         End Select
 
+    End Sub
+
+    ''' <summary>
+    ''' Binds to the Tips table in display order; the order is set on the table's view first, so
+    ''' that binding makes one row current only.
+    ''' </summary>
+    Private Sub BindTips()
+        _Data.Tips.DefaultView.Sort = "DisplayOrder ASC"
+        TipsBindingSource.DataSource = _Data.Tips
     End Sub
 
     Private Sub ConfigurePreviousAndNextButtons()

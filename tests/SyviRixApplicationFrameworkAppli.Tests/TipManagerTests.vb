@@ -1,0 +1,34 @@
+Imports System.Windows.Forms
+Imports SyviRix.ApplicationFramework.ApplicationTips
+
+Public Class TipManagerTests
+
+    ''' <summary>
+    ''' The tip that the dialog shows is marked as displayed and saved back to the tips file.
+    ''' </summary>
+    <Fact>
+    Public Sub ShownTipIsMarkedAndSavedBack()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".xml")
+        IO.File.WriteAllText(file, "<TipsDataSet xmlns=""http://tempuri.org/TipsDataSet.xsd"">" &
+            "<Tips><TipID>1</TipID><TipContent>First</TipContent><DisplayOrder>1</DisplayOrder></Tips>" &
+            "<Tips><TipID>2</TipID><TipContent>Second</TipContent><DisplayOrder>2</DisplayOrder></Tips></TipsDataSet>")
+
+        Dim closer As New Timer With {.Interval = 200}
+        AddHandler closer.Tick, Sub()
+                                    For Each f As Form In Application.OpenForms
+                                        closer.Stop()
+                                        CType(f.Controls.Find("CloseButton", True)(0), Button).PerformClick()
+                                        Exit For
+                                    Next
+                                End Sub
+        closer.Start()
+        Using manager As New TipManager(file)
+            manager.ShowApplicationTip()
+        End Using
+
+        Dim saved As New TipsDataSet(file)
+        Assert.False(saved.Tips.FindByTipID(1).IsLastDisplayedDateNull())
+        Assert.True(saved.Tips.FindByTipID(2).IsLastDisplayedDateNull())
+    End Sub
+
+End Class
