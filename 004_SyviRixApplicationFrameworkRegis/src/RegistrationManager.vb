@@ -23,6 +23,13 @@ Public Class RegistrationManager
     End Sub
 
     ''' <summary>
+    ''' Creates a new RegistrationManager from the parts of an <see cref="SyviRix.ApplicationFramework.Registration.ApplicationInformation"/>.
+    ''' </summary>
+    Public Sub New(ByVal registrySubKey As String, ByVal code As String, ByVal buyNowUrl As String, ByVal trialVersionLimitations As List(Of String))
+        Me.New(New ApplicationInformation(registrySubKey, code, buyNowUrl, trialVersionLimitations))
+    End Sub
+
+    ''' <summary>
     ''' Gets or Sets the active application user.
     ''' </summary>
     ''' <value></value>
@@ -118,7 +125,7 @@ Public Class RegistrationManager
             If g_ApplicationUser.IsRegistered Then
                 g_ApplicationUser.UserEmail = email
                 ' The new address is saved at once through SaveRegistration.
-                SaveRegistration(g_ApplicationUser)
+                RegistrationUtilities.SaveRegistration(g_ApplicationUser)
             Else
                 Throw New ArgumentOutOfRangeException("Email address can only be updated for registered users.")
             End If

@@ -26,7 +26,7 @@ Partial Class EditImportFileNameTemplateForm
         Me.OKButton = New Infragistics.Win.Misc.UltraButton
         Me.CancelEditButton = New Infragistics.Win.Misc.UltraButton
         Me.MainTableLayoutPanel = New System.Windows.Forms.TableLayoutPanel
-        Me.ImportFileNameMaskEditor = New SyviRix.ValbeTro.ImportFileNameMaskEditor
+        Me.ImportFileNameMaskEditor = New SyviRix.ImportFileNameMaskEditor
         Me.HelpProvider = New System.Windows.Forms.HelpProvider
         Me.TableLayoutPanel1.SuspendLayout()
         Me.MainTableLayoutPanel.SuspendLayout()
@@ -84,7 +84,7 @@ Partial Class EditImportFileNameTemplateForm
         'ImportFileNameMaskEditor
         '
         Me.ImportFileNameMaskEditor.Dock = System.Windows.Forms.DockStyle.Fill
-        Me.ImportFileNameMaskEditor.EditMode = SyviRix.ValbeTro.ImportFileNameMaskEditor.EditModeType.Basic
+        Me.ImportFileNameMaskEditor.EditMode = SyviRix.ImportFileNameMaskEditor.EditModeType.Basic
         Me.ImportFileNameMaskEditor.ImportFileNameMask = "{Album} - {TrackNumber} {Artist} - {Title}"
         Me.ImportFileNameMaskEditor.Location = New System.Drawing.Point(3, 3)
         Me.ImportFileNameMaskEditor.Name = "ImportFileNameMaskEditor"
@@ -115,7 +115,7 @@ Partial Class EditImportFileNameTemplateForm
 
     End Sub
     Friend WithEvents TableLayoutPanel1 As System.Windows.Forms.TableLayoutPanel
-    Friend WithEvents ImportFileNameMaskEditor As SyviRix.ValbeTro.ImportFileNameMaskEditor
+    Friend WithEvents ImportFileNameMaskEditor As SyviRix.ImportFileNameMaskEditor
     Friend WithEvents MainTableLayoutPanel As System.Windows.Forms.TableLayoutPanel
     Friend WithEvents CancelEditButton As Infragistics.Win.Misc.UltraButton
     Friend WithEvents OKButton As Infragistics.Win.Misc.UltraButton

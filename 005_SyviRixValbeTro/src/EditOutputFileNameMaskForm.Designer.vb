@@ -75,7 +75,7 @@ Partial Class EditOutputFileNameMaskForm
         '
         'outputFileNameMaskEditor
         '
-        Me.outputFileNameMaskEditor.ControlPurpose = SyviRix.FileProcessing.FileNameMaskEditor.Purpose.RecordingDateSequenceFileRename
+        Me.outputFileNameMaskEditor.ControlPurpose = SyviRix.FileProcessing.FileNameMaskEditor.Purpose.CreateOutputFileNameMask
         Me.outputFileNameMaskEditor.Dock = System.Windows.Forms.DockStyle.Fill
         Me.outputFileNameMaskEditor.FileNameMaskString = ""
         Me.outputFileNameMaskEditor.Location = New System.Drawing.Point(3, 3)

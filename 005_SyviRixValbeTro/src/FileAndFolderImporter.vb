@@ -78,7 +78,7 @@ Public Class FileAndFolderImporter
                     MessageBox.Show(uaex.Message, Utilities.GetResolvedApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     g_EventLogger.AddExceptionInformation(uaex, String.Empty)
                 Catch ex As Exception
-                    Utilities.ReportException(ex, Nothing, "")
+                    Utilities.ReportException(ex)
                 End Try
             End If
         End Using
@@ -111,7 +111,7 @@ Public Class FileAndFolderImporter
                     MessageBox.Show(uae.Message, Utilities.GetResolvedApplicationName, MessageBoxButtons.OK, MessageBoxIcon.Error)
                     g_EventLogger.AddExceptionInformation(uae, String.Empty)
                 Catch ex As Exception
-                    Utilities.ReportException(ex, Nothing, "")
+                    Utilities.ReportException(ex)
                 End Try
             End If
         End Using

@@ -119,7 +119,7 @@ Private _SongData As SongBookDBDataSet
         Catch ex As Exception
             ' Any other error goes to the shared reporter, and SynchronizationComplete also
             ' stays False.
-            Utilities.ReportException(ex, Nothing, String.Empty)
+            Utilities.ReportException(ex)
         End Try
     End Sub
 
@@ -176,7 +176,7 @@ Private _SongData As SongBookDBDataSet
         Catch userEx As UserCancellationException
             g_EventLogger.AddEntry("User cancelled file and folder synchronization.")
         Catch ex As Exception
-            Utilities.ReportException(ex, Nothing, String.Empty)
+            Utilities.ReportException(ex)
         End Try
     End Sub
 
@@ -518,7 +518,7 @@ Private _SongData As SongBookDBDataSet
                 Catch userEx As UserCancellationException
                     Throw
                 Catch ex As Exception
-                    Utilities.ReportException(ex, Nothing, String.Empty)
+                    Utilities.ReportException(ex)
                 End Try
             Next songItem
         End Using
@@ -541,7 +541,7 @@ Private _SongData As SongBookDBDataSet
                     End If
                     messenger.UpdateProgress()
                 Catch ex As Exception
-                    Utilities.ReportException(ex, Nothing, String.Empty)
+                    Utilities.ReportException(ex)
                 End Try
             Next songItem
         End Using

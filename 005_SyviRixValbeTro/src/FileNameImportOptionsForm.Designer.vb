@@ -68,7 +68,7 @@ Partial Class FileNameImportOptionsForm
         Me.PreferNewSongTitleCheckBox = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
         Me.PreferNewArtistCheckBox = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
         Me.PreferNewAlbumCheckBox = New Infragistics.Win.UltraWinEditors.UltraCheckEditor()
-        Me.FileExtensionSelector = New SyviRix.ValbeTro.FileExtensionSelector()
+        Me.FileExtensionSelector = New SyviRix.FileExtensionSelector()
         Me.RootSearchFolderDialog = New System.Windows.Forms.FolderBrowserDialog()
         Me.FileNameImportUltraToolTipManager = New Infragistics.Win.UltraWinToolTip.UltraToolTipManager(Me.components)
         Me.InboxControlStyler = New Infragistics.Win.AppStyling.Runtime.InboxControlStyler(Me.components)

@@ -68,9 +68,9 @@ Public Class FileNameImportOptionsForm
     Friend ReadOnly Property ImportSearchType() As SearchType
         Get
             If SearchSubFoldersCheckBox.Checked Then
-                Return SearchType.SearchRootFolderAndSubfolders
+                Return SearchType.Recursive
             Else
-                Return SearchType.SearchRootFolderOnly
+                Return SearchType.NonRecursive
             End If
         End Get
     End Property
@@ -162,19 +162,19 @@ Public Class FileNameImportOptionsForm
         AddControlToValidationList(textBox)
 
         Select Case FileNameMask.ValidateFileNameMask(textBox.Text)
-            Case FileNameMask.FileNameMaskValidationResult.EmptyMask
+            Case FileNameMask.FileNameMaskValidationResult.IsNullOrEmpty
                 ErrorProvider.SetError(textBox, "Template can not be empty.")
 
-            Case FileNameMask.FileNameMaskValidationResult.NoDataElements
+            Case FileNameMask.FileNameMaskValidationResult.ContainsZeroElements
                 ErrorProvider.SetError(textBox, "Template must contain at least one data element.")
 
-            Case FileNameMask.FileNameMaskValidationResult.UnrecognizedDataElements
+            Case FileNameMask.FileNameMaskValidationResult.ContainsInvalidMaskElements
                 ErrorProvider.SetError(textBox, "Template contains one or more invalid data elements.")
 
-            Case FileNameMask.FileNameMaskValidationResult.IllegalCharacters
+            Case FileNameMask.FileNameMaskValidationResult.ContainsInvalidCharacters
                 ErrorProvider.SetError(textBox, "Template contains one or more invalid characters.  Please ensure \,/,:,?,*,<,> and | are not in this template.")
 
-            Case FileNameMask.FileNameMaskValidationResult.DataElementsOccurMoreThanOnce
+            Case FileNameMask.FileNameMaskValidationResult.ContainsDuplicateMaskElements
                 ErrorProvider.SetError(textBox, "Template can only contain one of each data element.  Please remove any duplicates.")
 
             Case FileNameMask.FileNameMaskValidationResult.Valid
@@ -251,16 +251,16 @@ Public Class FileNameImportOptionsForm
     ''' <summary>
     ''' Depends on the designer's item order: AlwaysPrompt, PromptOnMismatch, IgnoreMismatch. Index
     ''' 1 maps to PromptOnMismatch and 2 to IgnoreMismatch, while 0 and -1 both fall to
-    ''' CorePreventNewSong_FullCorrespondence. Reordering the items changes this mapping.
+    ''' AlwaysPrompt. Reordering the items changes this mapping.
     ''' </summary>
     Friend Function GetProcessMethod() As ProcessMethodType
         Select Case mismatchOptionSet.CheckedIndex
             Case 1
-                Return ProcessMethodType.ReadNewSongsOnly_PromptOnMismatch
+                Return ProcessMethodType.PromptOnMismatch
             Case 2
-                Return ProcessMethodType.ReadNewSongsOnly_IgnoreMismatch
+                Return ProcessMethodType.IgnoreMismatch
             Case Else
-                Return ProcessMethodType.CorePreventNewSong_FullCorrespondence
+                Return ProcessMethodType.AlwaysPrompt
         End Select
     End Function
 

@@ -207,7 +207,7 @@ Public Class FileRenamer
             MessageBox.Show(accessDenied.Message, GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Error)
             g_EventLogger.AddExceptionInformation(accessDenied, String.Empty)
         Catch ex As Exception
-            Utilities.ReportException(ex, Nothing, "")
+            Utilities.ReportException(ex)
         End Try
     End Sub
 
@@ -231,11 +231,11 @@ Public Class FileRenamer
         Else
             Try
                 ' IIf returns Object and evaluates both choices, hence the CType back to
-                ' SearchType; SearchAllSubFolders True selects SearchAllSubdirectories. Each
+                ' SearchType; SearchAllSubFolders True selects Recursive. Each
                 ' mask string gets its own FileNameMask.
                 Return New FilesToProcess(RootDirectory, _
                                           FileExtensions, _
-                                          CType(IIf(SearchAllSubFolders, SearchType.SearchAllSubdirectories, SearchType.SearchCurrentDirectoryOnly), SearchType), _
+                                          CType(IIf(SearchAllSubFolders, SearchType.Recursive, SearchType.NonRecursive), SearchType), _
                                           New FileNameMask(InputFileNameMask), _
                                           New FileNameMask(OutputFileNameMask), _
                                           ProcessMethod, _

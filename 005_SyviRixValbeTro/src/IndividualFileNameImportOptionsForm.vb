@@ -150,13 +150,13 @@ Public Class IndividualFileNameImportOptionsForm
         ' Maps each FileNameMask validation result to its message; OK clears the error so
         ' IsFormValid accepts this control.
         Select Case FileNameMask.ValidateFileNameMask(textBox.Text)
-            Case FileNameMask.FileNameMaskValidationResult.Empty
+            Case FileNameMask.FileNameMaskValidationResult.IsNullOrEmpty
                 ErrorProvider.SetError(textBox, "Template can not be empty.")
 
-            Case FileNameMask.FileNameMaskValidationResult.ContainsNoElements
+            Case FileNameMask.FileNameMaskValidationResult.ContainsZeroElements
                 ErrorProvider.SetError(textBox, "Template must contain at least one data element.")
 
-            Case FileNameMask.FileNameMaskValidationResult.ContainsInvalidElements
+            Case FileNameMask.FileNameMaskValidationResult.ContainsInvalidMaskElements
                 ErrorProvider.SetError(textBox, "Template contains one or more invalid data elements.")
 
             Case FileNameMask.FileNameMaskValidationResult.ContainsInvalidCharacters
@@ -164,10 +164,10 @@ Public Class IndividualFileNameImportOptionsForm
                                  "Template contains one or more invalid characters.  " & _
                                  "Please ensure \,/,:,?,*,<,> and | are not in this template.")
 
-            Case FileNameMask.FileNameMaskValidationResult.HasDuplicateElements
+            Case FileNameMask.FileNameMaskValidationResult.ContainsDuplicateMaskElements
                 ErrorProvider.SetError(textBox, "Template can only contain one of each data element.  Please remove any duplicates.")
 
-            Case FileNameMask.FileNameMaskValidationResult.OK
+            Case FileNameMask.FileNameMaskValidationResult.Valid
                 ErrorProvider.SetError(textBox, String.Empty)
         End Select
     End Sub
@@ -289,9 +289,9 @@ Public Class IndividualFileNameImportOptionsForm
         ' Reordering the items changes the mapping.
         Select Case Me.MismatchOptionSet.CheckedIndex
             Case 1
-                Return ProcessMethodType.PromptOnError
+                Return ProcessMethodType.PromptOnMismatch
             Case 2
-                Return ProcessMethodType.Ignore
+                Return ProcessMethodType.IgnoreMismatch
             Case Else
                 Return ProcessMethodType.AlwaysPrompt
         End Select

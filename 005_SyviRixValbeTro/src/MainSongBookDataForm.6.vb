@@ -259,7 +259,7 @@ Partial Public Class MainSongBookDataForm
             Case "Check For Updates"
                 g_EventLogger.AddEntry("User selected CHECK FOR UPDATES from menu system.")
                 ' Passes the Manual update type, unlike any automatic check the application makes.
-                CheckForApplicationUpdates(SyviRix.ApplicationFramework.Misc.ApplicationUpdater.UpdateType.Manual)
+                Utilities.CheckForApplicationUpdates(SyviRix.ApplicationFramework.Misc.ApplicationUpdater.UpdateType.Manual)
 
             ' Disc Top Tool bar events go here
             Case "Add New Disc"

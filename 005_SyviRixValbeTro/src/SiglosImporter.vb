@@ -113,7 +113,7 @@ Public Class SiglosImporter
             If TypeOf e.Error Is InvalidOperationException Then
                 MessageBox.Show(e.Error.Message, GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Error)
             Else
-                Utilities.ReportException(e.Error, Nothing, "")
+                Utilities.ReportException(e.Error)
             End If
         End If
     End Sub

@@ -97,15 +97,15 @@ Public Class SynchronizeFileAndFolderNamesForm
         ' IsFormValid then treats as valid.
         Dim ValidationResult As FileNameMaskValidationResult = ValidateFileNameMask(textBox.Text)
         Select Case ValidationResult
-            Case FileNameMaskValidationResult.Empty
+            Case FileNameMaskValidationResult.IsNullOrEmpty
                 ErrorProvider.SetError(textBox, "Template can not be empty.")
-            Case FileNameMaskValidationResult.ContainsNoInsertions
+            Case FileNameMaskValidationResult.ContainsZeroElements
                 ErrorProvider.SetError(textBox, "Template must contain at least one data element.")
-            Case FileNameMaskValidationResult.ContainsInvalidInsertion
+            Case FileNameMaskValidationResult.ContainsInvalidMaskElements
                 ErrorProvider.SetError(textBox, "Template contains one or more invalid data elements.")
             Case FileNameMaskValidationResult.ContainsInvalidCharacters
                 ErrorProvider.SetError(textBox, "Template contains one or more invalid characters.  Please ensure \,/,:,?,*,<,> and | are not in this template.")
-            Case FileNameMaskValidationResult.ContainsDuplicateInsertions
+            Case FileNameMaskValidationResult.ContainsDuplicateMaskElements
                 ErrorProvider.SetError(textBox, "Template can only contain one of each data element.  Please remove any duplicates.")
             Case Else
                 'Returning an string of length 0 removes the error from the error provider.

@@ -357,13 +357,13 @@ Public NotInheritable Class Utilities
         Dim categories As New List(Of FileExtensionCategoryType)
         ' For example, with only SearchMusicFiles and SearchVideoFiles on, categories becomes {A,
         ' V} and only the extensions of those two categories are returned.
-        If My.Settings.SearchKaraokeFiles Then categories.Add(FileExtensionCategoryType.K)
-        If My.Settings.SearchMusicFiles Then categories.Add(FileExtensionCategoryType.A)
-        If My.Settings.SearchVideoFiles Then categories.Add(FileExtensionCategoryType.V)
-        If My.Settings.SearchOtherFiles Then categories.Add(FileExtensionCategoryType.O)
+        If My.Settings.SearchKaraokeFiles Then categories.Add(FileExtensionCategoryType.Karaoke)
+        If My.Settings.SearchMusicFiles Then categories.Add(FileExtensionCategoryType.Music)
+        If My.Settings.SearchVideoFiles Then categories.Add(FileExtensionCategoryType.Video)
+        If My.Settings.SearchOtherFiles Then categories.Add(FileExtensionCategoryType.Other)
 
         'if no categories were allowed then setup with default karaoke
-        If categories.Count = 0 Then categories.Add(FileExtensionCategoryType.K)
+        If categories.Count = 0 Then categories.Add(FileExtensionCategoryType.Karaoke)
 
         'get the file extensions based on the categories sent.
         Dim extensionCategories As FileExtensionCategoryType() = categories.ToArray
@@ -383,8 +383,8 @@ Public NotInheritable Class Utilities
 
         'get the file extensions based on the categories sent.
         Dim extensionCategories As FileExtensionCategoryType() =
-            New FileExtensionCategoryType() {FileExtensionCategoryType.K, FileExtensionCategoryType.A,
-                                             FileExtensionCategoryType.V, FileExtensionCategoryType.O}
+            New FileExtensionCategoryType() {FileExtensionCategoryType.Karaoke, FileExtensionCategoryType.Music,
+                                             FileExtensionCategoryType.Video, FileExtensionCategoryType.Other}
         Dim resolvedExtensions As String() = extensions.ToStringArray(extensionCategories)
         Return resolvedExtensions
     End Function
@@ -397,7 +397,7 @@ Public NotInheritable Class Utilities
     Friend Shared Function GetFileDialogFilter() As String
         Dim sb As New StringBuilder
         Dim categories As FileExtensionCategoryType() =
-            {FileExtensionCategoryType.K, FileExtensionCategoryType.A, FileExtensionCategoryType.V}
+            {FileExtensionCategoryType.Karaoke, FileExtensionCategoryType.Music, FileExtensionCategoryType.Video}
         For Each category As FileExtensionCategoryType In categories
             Dim resolvedFilter As String = GetFileDialogFilterByCategory(category)
             If String.IsNullOrEmpty(resolvedFilter) Then

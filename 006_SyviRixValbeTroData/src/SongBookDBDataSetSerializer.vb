@@ -11,7 +11,7 @@ Public NotInheritable Class SongBookDBDataSetSerializer
         End If
         Dim tempFileName As String = Path.Combine(Path.GetTempPath, Path.GetFileName(fileName))
         Using zip As ZipFile = ZipFile.Read(fileName)
-            zip.Entries.Item(0).Extract(Path.GetTempPath, ExtractExistingFileAction.OverwriteSilently)
+            zip(0).Extract(Path.GetTempPath, ExtractExistingFileAction.OverwriteSilently)
         End Using
         Dim result As SongBookDBDataSet
         Using tempFile As New FileStream(tempFileName, FileMode.Open)
@@ -36,7 +36,7 @@ Public NotInheritable Class SongBookDBDataSetSerializer
             tempFile.Position = 0
             Using zip As New ZipFile
 
-                zip.AddEntry(fileName, String.Empty, tempFile)
+                zip.AddEntry(Path.GetFileName(fileName), tempFile)
                 zip.Save(fileName)
 
             End Using

@@ -2,4 +2,5 @@
     Normal
     Uppercase
     Lowercase
+    None
 End Enum

@@ -81,8 +81,8 @@ Public Class FileExtension
     Else
       If [extension].Contains(".") Then Return False ' should not contain .
     End If
-    If ([extension].Contains(New String(Path.GetInvalidFileNameChars()))) Then Return False ' should not contains invalid filename chars
-    If ([extension].Contains(New String(Path.GetInvalidPathChars()))) Then Return False ' should not contains invalid path chars
+    If ([extension].IndexOfAny(Path.GetInvalidFileNameChars()) >= 0) Then Return False ' should not contains invalid filename chars
+    If ([extension].IndexOfAny(Path.GetInvalidPathChars()) >= 0) Then Return False ' should not contains invalid path chars
     If ([extension].Contains(Path.DirectorySeparatorChar)) Then Return False ' should not contain a directory separator char
     If ([extension].Contains(Path.AltDirectorySeparatorChar)) Then Return False ' should not contain an alt directory separator char
     Return True

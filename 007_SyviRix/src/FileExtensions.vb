@@ -45,7 +45,7 @@ Public Class FileExtensions
 
   End Function
 
-  Public Function ToStringArray(ByVal category As FileExtensionCategoryType) As String()
+  Public Overloads Function ToStringArray(ByVal category As FileExtensionCategoryType) As String()
 
     Dim extensions As List(Of FileExtension) = Me.GetFilteredList(category)
 
@@ -57,7 +57,7 @@ Public Class FileExtensions
   ''' Items come out grouped in the order the categories are given, and a category listed twice
   ''' appears twice.
   ''' </summary>
-  Public Function ToStringArray(ByVal categories As FileExtensionCategoryType()) As String()
+  Public Overloads Function ToStringArray(ByVal categories As FileExtensionCategoryType()) As String()
 
     Dim list As New FileExtensions()
 

@@ -2,7 +2,7 @@
  * Maps virtual paths onto a folder on the local disk and carries out every provider operation with
  * System.IO calls. LoadConfiguration must run first, because it reads the rootPath parameter into
  * m_RootPath and every other member depends on that field. Each operation converts its virtual
- * path with VirtualPathToPhysicalPath, which turns '/' into '\', joins the result onto the root
+ * path with VirtualPathToPhysicalPath, which turns '/' into the system's separator, joins the result onto the root
  * and rejects any path whose full form lies outside the root. List converts in the other direction
  * with PhysicalPathToVirtual.
  */
@@ -356,7 +356,7 @@ namespace SyviRix.ApplicationFramework.VirtualStorage.BuiltinProviders
         private string PhysicalPathToVirtual(string path, bool isFolder)
         {
             Uri uri = new Uri(path);
-            Uri relativeUri = new Uri(m_RootPath);
+            Uri relativeUri = new Uri(m_RootPath.TrimEnd(Path.DirectorySeparatorChar) + Path.DirectorySeparatorChar);
             // MakeRelativeUri returns forward slashes and encodes spaces as %20; the next line
             // turns %20 back into spaces.
             string relativePath = relativeUri.MakeRelativeUri(uri).ToString();
@@ -403,7 +403,7 @@ namespace SyviRix.ApplicationFramework.VirtualStorage.BuiltinProviders
         /// </summary>
         private static string VirtualPathToPhysicalRelativePath(string virtualPath)
         {
-            string relativePath = "." + virtualPath.Replace('/', '\\');
+            string relativePath = "." + virtualPath.Replace('/', Path.DirectorySeparatorChar);
             return relativePath;
         }
     }

@@ -38,7 +38,7 @@ Partial Class MyApplication
     Private Sub MyApplication_UnhandledException(ByVal sender As Object, ByVal e As Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
 
         Try
-            SyviRix.ValbeTro.Utilities.ReportException(e.Exception, Nothing, "")
+            SyviRix.ValbeTro.Utilities.ReportException(e.Exception)
         Catch ex As Exception
             Dim sb As New Text.StringBuilder
             sb.AppendLine("A problem has occured in " & SyviRix.ValbeTro.Utilities.GetResolvedApplicationName() & " and an attempt to report the problem to " & My.Application.Info.CompanyName & " has failed.")

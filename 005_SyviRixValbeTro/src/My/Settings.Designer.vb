@@ -974,9 +974,9 @@ Namespace My
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Basic")>  _
-        Public Property ImportFileNameTemplateEditMode() As SyviRix.ValbeTro.ImportFileNameMaskEditor.EditModeType
+        Public Property ImportFileNameTemplateEditMode() As SyviRix.ImportFileNameMaskEditor.EditModeType
             Get
-                Return CType(Me("ImportFileNameTemplateEditMode"),SyviRix.ValbeTro.ImportFileNameMaskEditor.EditModeType)
+                Return CType(Me("ImportFileNameTemplateEditMode"),SyviRix.ImportFileNameMaskEditor.EditModeType)
             End Get
             Set
                 Me("ImportFileNameTemplateEditMode") = value

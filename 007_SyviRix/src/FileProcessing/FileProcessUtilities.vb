@@ -310,7 +310,7 @@ Public Class FileProcessUtilities
 
             Try
                 'Change the Zip File's File Names.
-                For Each e As ZipEntry In zipFile
+                For Each e As ZipEntry In New List(Of ZipEntry)(zipFile.Entries)
                     Dim ext As String = Path.GetExtension(e.FileName)
                     e.FileName = ChangeExtension(newRootFileName, ext)
                 Next

@@ -206,7 +206,7 @@ Namespace FileProcessing
                                 And (Not Me.IsMatch Or SongElementsContainAnyDelimeters())) Then
                 Try
                     Me.ShowEditForm()
-                Catch ex As SyviRix.UserCancellationException
+                Catch ex As UserCancellationException
                     Throw
                 End Try
             End If
@@ -263,12 +263,12 @@ Namespace FileProcessing
             ' strip off last slash, this assumes the Directory passed in is valid
             Dim path As String = songFile.FilePath
             ' Relies on FilePath ending in a separator: 'C:\Karaoke\Disc 03\' loses its last
-            ' character to give 'C:\Karaoke\Disc 03', and the text after the last backslash, 'Disc
+            ' character to give 'C:\Karaoke\Disc 03', and the text after the last separator, 'Disc
             ' 03', becomes the disc number. An empty FilePath makes Substring throw
             ' ArgumentOutOfRangeException.
             Dim dir As String = path.Substring(0, path.Length - 1)
             ' strip off the directory portion only giving us the innermost directory name
-            _ProcessedSong.DiscNumber = dir.Substring(dir.LastIndexOf("\") + 1)
+            _ProcessedSong.DiscNumber = dir.Substring(dir.LastIndexOfAny(New Char() {"\"c, IO.Path.DirectorySeparatorChar}) + 1)
         End Sub
         ''' <summary>
         ''' For example, with elements Track, Artist, Title and non-elements '', ' - ', ' - ', '',

@@ -449,13 +449,13 @@ Public Class VerifyElementsForm
             Select Case MessageBox.Show(warningMessage.ToString(), "New File Name Will Be Ambiguous", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button1)
                Case Windows.Forms.DialogResult.No
                   ' Since they are going with song data as-is (even through there's problems), just mark as saved, return OK and exit.
-                  Me.SongToVerify.Artist = Me.artistTextBox.Text
-                  Me.SongToVerify.Title = Me.titleTextBox.Text
+                  Me.m_songToVerify.Artist = Me.artistTextBox.Text
+                  Me.m_songToVerify.Title = Me.titleTextBox.Text
                   ' CInt on the numeric editor's Value; the editor's MinValue of 0 keeps negative
                   ' numbers out.
-                  Me.SongToVerify.Track = CInt(Me.TrackNumberlNumericEditor.Value)
-                  Me.SongToVerify.Album = Me.albumTextBox.Text
-                  Me.SongToVerify.DiscNumber = Me.discNumberTextBox.Text
+                  Me.m_songToVerify.Track = CInt(Me.TrackNumberlNumericEditor.Value)
+                  Me.m_songToVerify.Album = Me.albumTextBox.Text
+                  Me.m_songToVerify.DiscNumber = Me.discNumberTextBox.Text
 
                   ' Assigning DialogResult on a modal form already ends ShowDialog; Close makes
                   ' the exit explicit.
@@ -488,11 +488,11 @@ Public Class VerifyElementsForm
          ' Return ok, save the data, and exit.
          Me.DialogResult = Windows.Forms.DialogResult.OK
 
-         Me.SongToVerify.Artist = Me.artistTextBox.Text
-         Me.SongToVerify.Title = Me.titleTextBox.Text
-         Me.SongToVerify.Track = CInt(Me.TrackNumberlNumericEditor.Value)
-         Me.SongToVerify.Album = Me.albumTextBox.Text
-         Me.SongToVerify.DiscNumber = Me.discNumberTextBox.Text
+         Me.m_songToVerify.Artist = Me.artistTextBox.Text
+         Me.m_songToVerify.Title = Me.titleTextBox.Text
+         Me.m_songToVerify.Track = CInt(Me.TrackNumberlNumericEditor.Value)
+         Me.m_songToVerify.Album = Me.albumTextBox.Text
+         Me.m_songToVerify.DiscNumber = Me.discNumberTextBox.Text
 
          ' but exit form so we can process rest of files.
          Me.Close()

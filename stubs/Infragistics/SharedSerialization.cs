@@ -1,0 +1,9 @@
+// Stand-in for the Infragistics WinForms controls (no package is served).
+// MainSongBookDataForm.EventHandlers.vb imports this namespace and uses nothing from it; one type makes it exist.
+namespace Infragistics.Shared.Serialization
+{
+    /// <summary>Placeholder: the namespace is imported but none of its types is used.</summary>
+    public static class SerializationStandIn
+    {
+    }
+}
