@@ -190,6 +190,7 @@ namespace Infragistics.Win
             {
                 case Label label:
                     label.Image = a.GetImage();
+                    label.ImageAlign = a.ImageHAlign == HAlign.Right ? ContentAlignment.MiddleRight : a.ImageHAlign == HAlign.Center ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft;
                     label.TextAlign = a.GetContentAlignment(label.TextAlign);
                     break;
                 case ButtonBase button:

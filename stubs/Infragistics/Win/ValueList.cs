@@ -28,8 +28,6 @@ namespace Infragistics.Win
         /// <summary>Checked marks the item an option set starts with.</summary>
         public CheckState CheckState { get; set; }
 
-        public object Tag { get; set; }
-
         internal ValueListItemsCollection Owner { get; set; }
 
         public override string ToString() => DisplayText;
@@ -101,8 +99,6 @@ namespace Infragistics.Win
 
         public ValueListItemsCollection ValueListItems { get; }
 
-        public object Tag { get; set; }
-
         /// <summary>Ascending or Descending sorts the items by their display text (now and after changes that a sort follows).</summary>
         public ValueListSortStyle SortStyle
         {
@@ -137,6 +133,6 @@ namespace Infragistics.Win
     {
         public ValueListsCollection() : base(list => list.Key) { }
 
-        public ValueList Add(string key) => Add(new ValueList { Key = key });
+        public ValueList Add(string key) => base.Add(new ValueList { Key = key });
     }
 }

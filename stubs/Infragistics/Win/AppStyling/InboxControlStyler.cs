@@ -1,6 +1,5 @@
 // Stand-in for the Infragistics WinForms controls (no package is served).
 // Infragistics.Win.AppStyling.Runtime: application styling of plain controls (kept, not drawn here).
-using System.Collections.Generic;
 using System.ComponentModel;
 using System.Windows.Forms;
 
@@ -23,19 +22,16 @@ namespace Infragistics.Win.AppStyling.Runtime
         public DefaultableBoolean UseAppStyling { get; set; }
     }
 
-    /// <summary>Keeps the style settings of plain controls (the stand-in draws no application styles).</summary>
+    /// <summary>Application styling of plain controls (the stand-in draws no application styles).</summary>
     public class InboxControlStyler : Component, ISupportInitialize
     {
-        private readonly Dictionary<Control, InboxControlStyleSettings> _settings = new Dictionary<Control, InboxControlStyleSettings>();
-
         public InboxControlStyler() { }
         public InboxControlStyler(IContainer container) { container?.Add(this); }
 
         public ApplyAppStyling ApplyAppStyling { get; set; }
 
-        public void SetStyleSettings(Control control, InboxControlStyleSettings settings) => _settings[control] = settings;
-
-        public InboxControlStyleSettings GetStyleSettings(Control control) => _settings.TryGetValue(control, out var s) ? s : null;
+        /// <summary>Application styles are not drawn here, so the settings change nothing.</summary>
+        public void SetStyleSettings(Control control, InboxControlStyleSettings settings) { }
 
         public void BeginInit() { }
         public void EndInit() { }

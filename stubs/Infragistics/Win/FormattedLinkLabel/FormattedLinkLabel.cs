@@ -12,7 +12,7 @@ namespace Infragistics.Win.FormattedLinkLabel
 {
     public enum TreatValueAs { Auto = 0, FormattedText, URL, Text }
 
-    public enum FormattedLinkEditorAction { Copy = 0, Cut, Paste, Undo, Redo, SelectAll, Delete }
+    public enum FormattedLinkEditorAction { Copy = 0, Cut, Paste }
 
     /// <summary>What a click on a link of the label hit.</summary>
     public class LinkClickedEventArgs : EventArgs
@@ -125,9 +125,6 @@ namespace Infragistics.Win.FormattedLinkLabel
                 case FormattedLinkEditorAction.Copy: Copy(); return true;
                 case FormattedLinkEditorAction.Cut: Cut(); return true;
                 case FormattedLinkEditorAction.Paste: Paste(); return true;
-                case FormattedLinkEditorAction.Undo: Undo(); return true;
-                case FormattedLinkEditorAction.SelectAll: SelectAll(); return true;
-                case FormattedLinkEditorAction.Delete: SelectedText = string.Empty; return true;
                 default: return false;
             }
         }

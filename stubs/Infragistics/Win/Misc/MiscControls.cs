@@ -22,8 +22,6 @@ namespace Infragistics.Win.Misc
             get => GetStyle(ControlStyles.Selectable);
             set => SetStyle(ControlStyles.Selectable, value);
         }
-
-        public EmbeddableElementDisplayStyle ButtonStyle { get; set; }
     }
 
     /// <summary>A text label.</summary>
@@ -86,9 +84,5 @@ namespace Infragistics.Win.Layout
     public class GridBagConstraint
     {
         public FillType Fill { get; set; }
-        public int OriginX { get; set; }
-        public int OriginY { get; set; }
-        public int SpanX { get; set; } = 1;
-        public int SpanY { get; set; } = 1;
     }
 }

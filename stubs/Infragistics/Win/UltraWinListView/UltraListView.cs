@@ -37,10 +37,7 @@ namespace Infragistics.Win.UltraWinListView
             set { _value = value; Item.Text = value?.ToString() ?? string.Empty; }
         }
 
-        public string Text => Item.Text;
-        public object Tag { get; set; }
         public Appearance Appearance { get => _appearance.Value; set => _appearance.Value = value; }
-        public int Index => Item.Index;
     }
 
     /// <summary>The items of an <see cref="UltraListView"/>.</summary>
@@ -56,8 +53,6 @@ namespace Infragistics.Win.UltraWinListView
 
         public UltraListViewItem this[int index] => (UltraListViewItem)Base[index].Tag;
 
-        public UltraListViewItem this[string key] => (UltraListViewItem)Base[key]?.Tag;
-
         public UltraListViewItem Add(UltraListViewItem item)
         {
             item.Owner = _owner;
@@ -66,20 +61,7 @@ namespace Infragistics.Win.UltraWinListView
             return item;
         }
 
-        public UltraListViewItem Add(string key, object value) => Add(new UltraListViewItem(value, null) { Key = key });
-
-        public void AddRange(params UltraListViewItem[] items)
-        {
-            foreach (UltraListViewItem item in items) Add(item);
-        }
-
-        public void Remove(UltraListViewItem item) => Base.Remove(item.Item);
-
-        public void RemoveAt(int index) => Base.RemoveAt(index);
-
         public void Clear() => Base.Clear();
-
-        public bool Exists(string key) => Base.ContainsKey(key);
 
         public IEnumerator<UltraListViewItem> GetEnumerator()
         {

@@ -33,11 +33,8 @@ namespace Infragistics.Win.UltraWinStatusBar
 
         public string Key { get; set; }
         public string Text { get => Label.Text; set => Label.Text = value; }
-        public string ToolTipText { get => Label.ToolTipText; set => Label.ToolTipText = value; }
-        public int Width { get => Label.Width; set { Label.AutoSize = false; Label.Width = value; } }
         public PanelStyle Style { get; set; }
         public Appearance Appearance { get => _appearance.Value; set => _appearance.Value = value; }
-        public object Tag { get; set; }
 
         public bool Visible
         {
@@ -58,8 +55,6 @@ namespace Infragistics.Win.UltraWinStatusBar
         private readonly UltraStatusBar _owner;
 
         internal StatusPanelsCollection(UltraStatusBar owner) { _owner = owner; }
-
-        public UltraStatusPanel Add(string key) => Add(new UltraStatusPanel { Key = key });
 
         protected override void OnInserted(UltraStatusPanel item) => _owner.Items.Insert(IndexOf(item), item.Label);
 

@@ -57,13 +57,6 @@ namespace Infragistics.Win.UltraWinTabControl
             }
         }
 
-        public object Tag { get; set; }
-
-        /// <summary>The control this tab belongs to.</summary>
-        public UltraTabControl TabControl { get; internal set; }
-
-        public int Index => TabControl?.Tabs.IndexOf(this) ?? -1;
-
         public override string ToString() => Text ?? Key;
     }
 
@@ -73,15 +66,6 @@ namespace Infragistics.Win.UltraWinTabControl
         private readonly UltraTabControl _owner;
 
         internal UltraTabsCollection(UltraTabControl owner) { _owner = owner; }
-
-        public UltraTab Add(string key, string text) => Add(new UltraTab(key) { Text = text });
-
-        protected override void OnInserted(UltraTab item) => item.TabControl = _owner;
-
-        protected override void OnRemoved(UltraTab item)
-        {
-            if (item.TabControl == _owner) item.TabControl = null;
-        }
 
         protected override void OnChanged() => _owner.SyncPages();
     }

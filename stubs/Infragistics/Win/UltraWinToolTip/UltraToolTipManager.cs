@@ -56,7 +56,6 @@ namespace Infragistics.Win.UltraWinToolTip
 
         public Control ContainingControl { get; set; }
         public string ToolTipTitle { get; set; }
-        public ToolTipImage ToolTipImage { get; set; }
 
         /// <summary>Sets (or with Nothing removes) the tooltip of <paramref name="control"/>.</summary>
         public void SetUltraToolTip(Control control, UltraToolTipInfo info)
@@ -72,16 +71,6 @@ namespace Infragistics.Win.UltraWinToolTip
             _infos[control] = info;
             info.Changed += OnInfoChanged;
             _toolTip.SetToolTip(control, info.GetPlainText());
-        }
-
-        public UltraToolTipInfo GetUltraToolTip(Control control)
-        {
-            if (!_infos.TryGetValue(control, out UltraToolTipInfo info))
-            {
-                info = new UltraToolTipInfo();
-                SetUltraToolTip(control, info);
-            }
-            return info;
         }
 
         private void OnInfoChanged(object sender, EventArgs e)
