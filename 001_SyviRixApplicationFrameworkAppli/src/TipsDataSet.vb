@@ -364,7 +364,7 @@ Partial Class TipsDataSet
                             UpdateDateModified(DirectCast(e.Row, TipsRow), .TipContent, e.ProposedValue.ToString)
                             ' This write raises ColumnChanging again for TipContentPlainText,
                             ' which matches no branch here and falls through.
-                            .TipContentPlainText = StringUtilities.ConvertRtfToPlainText(.TipContent)
+                            .TipContentPlainText = StringUtilities.ConvertRtfToPlainText(e.ProposedValue.ToString)
                         End If
                     End With
                 ElseIf (e.Column.ColumnName = "DisplayOrder") Then

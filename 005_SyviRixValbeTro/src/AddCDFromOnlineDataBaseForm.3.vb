@@ -830,6 +830,9 @@ Partial Public Class AddCDFromOnlineDataBaseForm
                 ' tools.
                 If m_ThisSongDatabase.Discs.Count = 1 Then
 
+                    ' Under Mono the disc's songs, bound to the relation while there was no disc,
+                    ' show the first disc's songs only once the disc list is reset.
+                    DiscsBindingSource.ResetBindings(False)
                     ' The record count first, then the data state, then the view: the view step
                     ' sets the grid and button states last, over what the count step set.
                     ConfigureDataControlsBasedOnNumberOfRecords()
@@ -897,9 +900,14 @@ Partial Public Class AddCDFromOnlineDataBaseForm
     ''' </summary>
     Private Sub SetDataSources()
         With Me
-            .DiscsBindingSource.DataSource = m_ThisSongDatabase
-            .SongsBindingSource.DataSource = m_ThisSongDatabase
-            .GenreBindingSource.DataSource = m_ThisSongDatabase
+            ' Mono drops the designer's DataMembers (set before a design-time Type data source) and
+            ' refuses its Sorts there: the sources are bound to the tables, the disc's songs to the
+            ' relation, and the sorts are set here.
+            .DiscsBindingSource.DataSource = m_ThisSongDatabase.Discs
+            .SongsBindingSource.DataSource = m_ThisSongDatabase.Songs
+            .GenreBindingSource.DataSource = m_ThisSongDatabase.Genre
+            .SongsByDiscBindingSource.DataMember = "FK_Songs_Discs"
+            .DiscsBindingSource.Sort = "DiscTitle ASC" : .SongsBindingSource.Sort = "SongTitle ASC" : .GenreBindingSource.Sort = "GenreName ASC"
         End With
     End Sub
 

@@ -369,7 +369,6 @@ Partial Class AddCDFromOnlineDataBaseForm
         '
         Me.DiscsBindingSource.DataMember = "Discs"
         Me.DiscsBindingSource.DataSource = GetType(Global.SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.DiscsBindingSource.Sort = "DiscTitle ASC"
         '
         'AlbumTextBox
         '
@@ -565,7 +564,6 @@ Partial Class AddCDFromOnlineDataBaseForm
         '
         Me.SongsByDiscBindingSource.DataMember = "FK_Songs_Discs"
         Me.SongsByDiscBindingSource.DataSource = Me.DiscsBindingSource
-        Me.SongsByDiscBindingSource.Sort = "TrackNumber ASC"
         '
         '_DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Left
         '
@@ -851,13 +849,11 @@ Partial Class AddCDFromOnlineDataBaseForm
         Me.SongsBindingSource.AllowNew = False
         Me.SongsBindingSource.DataMember = "Songs"
         Me.SongsBindingSource.DataSource = GetType(Global.SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.SongsBindingSource.Sort = "SongTitle ASC"
         '
         'GenreBindingSource
         '
         Me.GenreBindingSource.DataMember = "Genre"
         Me.GenreBindingSource.DataSource = GetType(Global.SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.GenreBindingSource.Sort = "GenreName ASC"
         '
         'MainSongBookDataForm_Fill_Panel
         '

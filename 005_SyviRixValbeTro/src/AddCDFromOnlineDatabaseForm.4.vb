@@ -196,7 +196,7 @@ Partial Class AddCDFromOnlineDataBaseForm
     Private Sub AddCDFromOnlineDatabaseForm_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
         BringToFront()
         CloseFormIfNoDrivesInstalled()
-        ConfigureCDInsertedEvent()
+        If Not m_NoDrivesInstalled Then ConfigureCDInsertedEvent()
     End Sub
 
     ''' <summary>
@@ -433,7 +433,8 @@ Partial Class AddCDFromOnlineDataBaseForm
     Private Sub AllSongsUltraGrid_InitializeRow(ByVal sender As Object, ByVal e As Infragistics.Win.UltraWinGrid.InitializeRowEventArgs) Handles AllSongsUltraGrid.InitializeRow
         ' DiscTitle is looked up from the Discs table by DiscID each time a row initializes, so it
         ' reflects the disc's current title whenever rows are refreshed.
-        e.Row.Cells("DiscTitle").Value = m_ThisSongDatabase.Discs.FindByDiscID(CType(e.Row.Cells("DiscID").Value, Integer)).DiscTitle
+        Dim l_Disc As SongBookDBDataSet.DiscsRow = m_ThisSongDatabase.Discs.FindByDiscID(CType(e.Row.Cells("DiscID").Value, Integer))
+        e.Row.Cells("DiscTitle").Value = If(l_Disc.IsDiscTitleNull, String.Empty, l_Disc.DiscTitle)
     End Sub
 
 #Region " Code assoicated with importing data from a CD "

@@ -53,9 +53,9 @@ Public Class CddbImporter : Implements IDisposable
 
 #Region " Import Process "
   ''' <summary>
-  ''' Returns False when LoadCD fails, the server reports no record or an unsuccessful code, or
-  ''' the chosen record cannot be read; nothing is queried unless the drive opened and reported
-  ''' ready.
+  ''' Returns False when LoadCD fails, the server cannot be reached or reports no record or an
+  ''' unsuccessful code, the user cancels the choice of matches, or the chosen record cannot be
+  ''' read; nothing is queried unless the drive opened and reported ready.
   ''' </summary>
   Friend Function ImportCDData() As Boolean
     Cursor.Current = Cursors.WaitCursor
@@ -94,6 +94,7 @@ Public Class CddbImporter : Implements IDisposable
               Else
                 ApplicationGlobals.g_EventLogger.AddEntry( _
                 "Multiple matches or less than exact match found, user canceled.")
+                Return False
               End If
             ' 200 is handled as the single exact match and is read straight from result.
             Case "200"
@@ -137,6 +138,7 @@ Public Class CddbImporter : Implements IDisposable
           String.Format(" - ({0})", ex.InnerException.Message))) : message.AppendLine()
           MessageBox.Show(message.ToString, "Problem Acessing Database Server", _
           MessageBoxButtons.OK)
+          Return False
         Catch ex As Exception
           Utilities.ReportException(ex, _
           String.Format("An error occured while accessing the {0} server to retrieve data.  The server may be temporarily unavailable.", _

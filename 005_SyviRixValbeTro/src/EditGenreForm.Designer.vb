@@ -106,7 +106,6 @@ Partial Class EditGenreForm
         '
         Me.GenreBindingSource.DataMember = "Genre"
         Me.GenreBindingSource.DataSource = GetType(SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.GenreBindingSource.Sort = "GenreName ASC"
         '
         'MainTableLayoutPanel
         '

@@ -228,6 +228,8 @@ Public Class EditGenreForm
         ' Swaps the design-time dataset type for the caller's table. From then on, grid edits and
         ' navigation operate on that table.
         Me.GenreBindingSource.DataSource = m_Genredata
+        ' Mono refuses the designer's Sort on the design-time type, so it is set here.
+        Me.GenreBindingSource.Sort = "GenreName ASC"
 
     End Sub
 #End Region

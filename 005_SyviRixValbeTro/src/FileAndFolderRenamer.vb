@@ -569,16 +569,13 @@ Private _SongData As SongBookDBDataSet
 
     'What it says on the tin.
     Friend Shared Function GetLowestLevelFolderNameFromPath(ByVal path As String) As String
-        ' Works only with backslash separators. "C:\Music\Disc1\" and "C:\Music\Disc1" both
-        ' give "Disc1", while null or a string with no backslash gives an empty string.
-        If String.IsNullOrEmpty(path) = False AndAlso path.Contains("\") Then
-            'See if the string ends with a "\".
-            If path.EndsWith("\") = True Then
-                Dim workPath As String = path.TrimEnd("\"c)
-                Return workPath.Substring(workPath.LastIndexOf("\") + 1)
-            Else
-                Return path.Substring(path.LastIndexOf("\") + 1)
-            End If
+        ' Takes backslashes and the platform's separator. "C:\Music\Disc1\", "C:\Music\Disc1" and
+        ' "/music/Disc1" all give "Disc1", while null or a string with no separator gives an empty string.
+        Dim separators() As Char = {"\"c, System.IO.Path.DirectorySeparatorChar}
+        If String.IsNullOrEmpty(path) = False AndAlso path.IndexOfAny(separators) >= 0 Then
+            'Trim any trailing separators first.
+            Dim workPath As String = path.TrimEnd(separators)
+            Return workPath.Substring(workPath.LastIndexOfAny(separators) + 1)
         End If
 
         Return String.Empty

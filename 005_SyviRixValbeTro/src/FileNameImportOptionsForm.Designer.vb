@@ -306,7 +306,7 @@ Partial Class FileNameImportOptionsForm
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 100.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 75.0!))
         Me.TableLayoutPanel2.Controls.Add(Me.SearchSubFoldersCheckBox, 0, 1)
-        Me.TableLayoutPanel2.Controls.Add(Me.BrowseButton, 0, 0)
+        Me.TableLayoutPanel2.Controls.Add(Me.BrowseButton, 1, 0)
         Me.TableLayoutPanel2.Controls.Add(Me.RootFolderNameTextBox, 0, 0)
         Me.TableLayoutPanel2.Dock = System.Windows.Forms.DockStyle.Fill
         Me.TableLayoutPanel2.Location = New System.Drawing.Point(3, 16)

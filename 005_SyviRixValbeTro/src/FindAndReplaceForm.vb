@@ -328,7 +328,7 @@ Friend Class FindAndReplaceForm
     ''' </summary>
     Private Function Replace() As Boolean
 
-        If GetCurrentlySelectedText() = GetSearchText() Then
+        If GetSearchText() <> "" AndAlso GetCurrentlySelectedText() = GetSearchText() Then
             If ReplaceCurrentlySelectedText() Then
                 Return True
             Else
@@ -457,6 +457,12 @@ Friend Class FindAndReplaceForm
         searchString = GetSearchText()
         direction = SearchDirectionUltraCombo.Value
 
+        ' An empty search text would match every field.
+        If String.IsNullOrEmpty(searchString) Then
+            MessageBox.Show("Please enter the text to find.", Utilities.GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Information)
+            Return False
+        End If
+
 
         ' Stored on the main form so a later dialog opened with FormPurpose.FindNext can repeat
         ' this search.
@@ -470,9 +476,8 @@ Friend Class FindAndReplaceForm
                 Select Case m_MainDataForm.MainTabControl.ActiveTab.Key
 
                     Case "DiscView"
-                        ' Up walks disc positions upward with step 1, from the current disc to the
-                        ' last one.
-                        If SearchDiscView(searchString, m_MainDataForm.DiscsBindingSource.Position, m_MainDataForm.DiscsBindingSource.List.Count - 1, 1) Then
+                        ' Up walks disc positions toward 0 with step -1.
+                        If SearchDiscView(searchString, m_MainDataForm.DiscsBindingSource.Position, 0, -1) Then
                             m_MainDataForm.WriteStatusMessage(String.Empty)
                             Return True
                         End If
@@ -534,8 +539,9 @@ Friend Class FindAndReplaceForm
             Case SearchDirection.Down
                 Select Case m_MainDataForm.MainTabControl.ActiveTab.Key
                     Case "DiscView"
-                        ' Down walks disc positions toward 0 with step -1.
-                        If SearchDiscView(searchString, m_MainDataForm.DiscsBindingSource.Position, 0, -1) Then
+                        ' Down walks disc positions with step 1, from the current disc to the last
+                        ' one.
+                        If SearchDiscView(searchString, m_MainDataForm.DiscsBindingSource.Position, m_MainDataForm.DiscsBindingSource.List.Count - 1, 1) Then
                             m_MainDataForm.WriteStatusMessage(String.Empty)
                             Return True
                         End If
@@ -666,9 +672,9 @@ Friend Class FindAndReplaceForm
                 Return True
             End If
 
-            ' The disc step is mapped to a grid direction: step 1 walks the grid as Up (first row
-            ' to last), and step -1 walks it as Down (last row to first).
-            direction = IIf(increment >= 1, SearchDirection.Up, SearchDirection.Down)
+            ' The disc step is mapped to a grid direction: step 1 walks the grid as Down (first
+            ' row to last), and step -1 walks it as Up (last row to first).
+            direction = IIf(increment >= 1, SearchDirection.Down, SearchDirection.Up)
 
             If FindSearchTextInUltraGrid(m_MainDataForm.SongsUltraGrid, searchText, direction) Then
                 Return True
@@ -678,7 +684,11 @@ Friend Class FindAndReplaceForm
             ' searched from the beginning.
             ResetDiscTextBoxedCheckedStatus()
 
+            ' The cell of an earlier match leaves edit mode before its disc does, and the next
+            ' disc is walked from its first (or last) row.
+            m_MainDataForm.SongsUltraGrid.PerformAction(Infragistics.Win.UltraWinGrid.UltraGridAction.ExitEditMode)
             m_MainDataForm.DiscsBindingSource.Position += increment
+            m_MainDataForm.SongsUltraGrid.ActiveCell = Nothing
         Next
 
         Return False
@@ -747,42 +757,42 @@ Friend Class FindAndReplaceForm
     End Function
 
     ''' <summary>
-    ''' Down uses step -1 and walks from the last row to the first; Up uses step 1 and walks from
+    ''' Up uses step -1 and walks from the last row to the first; Down uses step 1 and walks from
     ''' the first row to the last. Within each row, cells are walked in the same direction.
     ''' </summary>
     Private Function FindSearchTextInUltraGrid(ByVal grid As Infragistics.Win.UltraWinGrid.UltraGrid, ByVal searchText As String, ByVal direction As SearchDirection) As Boolean
         Dim minRowIndex, minCellIndex As Integer
-        Dim rowIncrement As Integer = IIf(direction = SearchDirection.Down, -1, 1)
+        Dim rowIncrement As Integer = IIf(direction = SearchDirection.Up, -1, 1)
 
-        Dim startRowIndex As Integer = IIf(direction = SearchDirection.Down, grid.Rows.Count - 1, 0)
+        Dim startRowIndex As Integer = IIf(direction = SearchDirection.Up, grid.Rows.Count - 1, 0)
 
         ' A search starts from the active row when there is one, so repeated calls continue from
-        ' the last match instead of restarting.
-        If grid.ActiveRow IsNot Nothing AndAlso grid.ActiveRow.Index > 0 Then
+        ' the last match instead of restarting (SearchDiscView clears it on each new disc).
+        If grid.ActiveRow IsNot Nothing Then
             startRowIndex = grid.ActiveRow.Index
         End If
 
         Dim startCellIndex As Integer
 
-        minRowIndex = IIf(direction = SearchDirection.Down, 0, grid.Rows.Count - 1)
+        minRowIndex = IIf(direction = SearchDirection.Up, 0, grid.Rows.Count - 1)
 
         For rowIndex As Integer = startRowIndex To minRowIndex Step rowIncrement
 
             If grid.Rows(rowIndex).IsGroupByRow = False Then
 
-                ' Default starting cell: the last cell when going Down, the first cell when going
-                ' Up.
-                startCellIndex = IIf(direction = SearchDirection.Down, grid.Rows(rowIndex).Cells.Count - 1, 0)
+                ' Default starting cell: the last cell when going Up, the first cell when going
+                ' Down.
+                startCellIndex = IIf(direction = SearchDirection.Up, grid.Rows(rowIndex).Cells.Count - 1, 0)
 
                 'On initial run start after the active cell.   Subsequent entries will start at either the end or beginning o the range based on sort order
+                ' After the row's last cell in this direction the start lies past the end, so the
+                ' row is not walked again.
                 If grid.ActiveCell IsNot Nothing AndAlso grid.ActiveCell.Row.Index = rowIndex Then
-                    If grid.ActiveCell.Column.Index <> grid.Rows.Count - 1 Then
-                        startCellIndex = grid.ActiveCell.Column.Index + rowIncrement
-                    End If
+                    startCellIndex = grid.ActiveCell.Column.Index + rowIncrement
                 End If
 
                 ' The last cell index to visit in the row for this direction.
-                minCellIndex = IIf(direction = SearchDirection.Down, 0, grid.Rows(rowIndex).Cells.Count - 1)
+                minCellIndex = IIf(direction = SearchDirection.Up, 0, grid.Rows(rowIndex).Cells.Count - 1)
 
                 For cellIndex As Integer = startCellIndex To minCellIndex Step rowIncrement
 

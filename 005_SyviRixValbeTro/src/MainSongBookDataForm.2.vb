@@ -169,7 +169,7 @@ Partial Public Class MainSongBookDataForm
 
         searchTool.ValueList.ValueListItems.Clear()
         _HelpIndexSearchStrings.Clear()
-        searchTool.ValueList.ValueListItems.Insert(0, New ValueListItem("ClearEntries", "<Clear Entries>"))
+        searchTool.ValueList.ValueListItems.Insert(0, New ValueListItem("<Clear Entries>", "<Clear Entries>"))
         _HelpIndexSearchStrings.Add("<Clear Entries>")
 
 
@@ -635,10 +635,8 @@ Partial Public Class MainSongBookDataForm
     ''' </summary>
     Private Sub ConfgiureHideDiscAndDuplicatesButtons()
         Dim currentDiscID As Integer
-        Dim current As DataRowView
 
         With MainUltraToolbarsManager
-            current = DiscsBindingSource.Current
             currentDiscID = GetCurrentDiscsID()
             If currentDiscID > 0 Then
 

@@ -422,6 +422,8 @@ Partial Public Class MainSongBookDataForm
     If Not discID = -1 Then
       Dim discToRename As DiscToRename = FileAndFolderRenamer.GetDiscToRename(_SongBookData, discID, DiscNumberTextBox.Text)
       If discToRename IsNot Nothing AndAlso Not discToRename.OldDiscTitle = discToRename.NewDiscTitle Then
+        ' A warning left from an earlier entry goes first, so a title that raises neither is clear.
+        ErrorProvider.SetError(DiscNumberTextBox, String.Empty)
         If My.Computer.FileSystem.DirectoryExists(discToRename.NewPath) Then
           ErrorProvider.Icon = My.Resources.SeriousError
           ' Placeholders are {0} a quote mark, {1} the new title, {2} the target path, and {3} a
@@ -482,10 +484,23 @@ Partial Public Class MainSongBookDataForm
 
 #Region " DataFileHasUncommittedChanges "
 	''' <summary>
-	''' Reports False when there is no data set, so it can be called before any file exists.
+	''' Reports False when there is no data set, so it can be called before any file exists. A
+	''' modified row counts only when a value differs from the loaded one: Mono's bindings write a
+	''' text box's unchanged value back when it loses focus, which marks its row Modified all the same.
 	''' </summary>
 	Private Function DataFileHasUncommittedChanges() As Boolean
-    Return _SongBookData IsNot Nothing AndAlso _SongBookData.HasChanges
+    If _SongBookData Is Nothing OrElse Not _SongBookData.HasChanges Then Return False
+    For Each table As DataTable In _SongBookData.Tables
+      For Each row As DataRow In table.Rows
+        If row.RowState = DataRowState.Added OrElse row.RowState = DataRowState.Deleted Then Return True
+        If row.RowState = DataRowState.Modified Then
+          For Each column As DataColumn In table.Columns
+            If Not Object.Equals(row(column, DataRowVersion.Original), row(column, DataRowVersion.Current)) Then Return True
+          Next
+        End If
+      Next
+    Next
+    Return False
 	End Function
 #End Region
   ''' <summary>

@@ -360,9 +360,18 @@ Partial Public Class MainSongBookDataForm
     ''' </summary>
     Private Sub SetDataSources()
         Try
-            DiscsBindingSource.DataSource = _SongBookData
-            SongsBindingSource.DataSource = _SongBookData
-            GenreBindingSource.DataSource = _SongBookData
+            ' Mono drops the designer's DataMembers (set before a design-time Type data source),
+            ' refuses its Sorts there, and loses a relation whose parent list is replaced: the
+            ' sources are bound to the tables, the disc's songs are attached again through the
+            ' relation, and the sorts are set here. Each source gets a view of its own, as a
+            ' data member does, so a sort set on a table's default view elsewhere leaves the grids.
+            SongsByDiscBindingSource.DataSource = Nothing
+            DiscsBindingSource.DataSource = New DataView(_SongBookData.Discs)
+            SongsBindingSource.DataSource = New DataView(_SongBookData.Songs)
+            GenreBindingSource.DataSource = New DataView(_SongBookData.Genre)
+            SongsByDiscBindingSource.DataMember = "FK_Songs_Discs"
+            SongsByDiscBindingSource.DataSource = DiscsBindingSource
+            DiscsBindingSource.Sort = "DiscTitle ASC" : SongsBindingSource.Sort = "SongTitle ASC" : GenreBindingSource.Sort = "GenreName ASC"
         Catch ex As ArgumentException
             If ex.Message.Contains("IBindingList") Then
                 ApplicationGlobals.g_EventLogger.AddExceptionInformation(ex, "Error occurred when setting data sources.")

@@ -324,7 +324,7 @@ Partial Public Class MainSongBookDataForm
                     Case "SongView"
                         SongsBindingSource.RemoveCurrent()
                         SongsBindingSource.EndEdit()
-                        ConfigureSongDataControls(SongsByDiscBindingSource)
+                        ConfigureSongDataControls(SongsBindingSource)
                 End Select
 
                 ConfigureDataControlsBasedOnChangedDataState()
@@ -518,8 +518,13 @@ Partial Public Class MainSongBookDataForm
             Case "Show Application Data Folder"
                 g_EventLogger.AddEntry("User selected SHOW APPLICATION DATA FOLDER from the menu system.")
                 ' Starting a process on a folder path opens that folder in the Windows shell, here
-                ' the current user's application data folder.
-                Process.Start(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData)
+                ' the current user's application data folder. Mono's shell cannot open a folder, so
+                ' there the folder is handed to the desktop's opener, xdg-open.
+                If Environment.OSVersion.Platform = PlatformID.Unix Then
+                    Process.Start("xdg-open", """" & My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData & """")
+                Else
+                    Process.Start(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData)
+                End If
 
             Case "Find"
                 ' Find, Replace and Find Next share one form, told apart by the FormPurpose value

@@ -568,7 +568,6 @@ Partial Class MainSongBookDataForm
         '
         Me.DiscsBindingSource.DataMember = "Discs"
         Me.DiscsBindingSource.DataSource = GetType(SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.DiscsBindingSource.Sort = "DiscTitle ASC"
         '
         'AlbumTextBox
         '
@@ -780,7 +779,6 @@ Partial Class MainSongBookDataForm
         '
         Me.SongsByDiscBindingSource.DataMember = "FK_Songs_Discs"
         Me.SongsByDiscBindingSource.DataSource = Me.DiscsBindingSource
-        Me.SongsByDiscBindingSource.Sort = "TrackNumber ASC"
         '
         '_DiscViewGridBagLayoutPanel_Toolbars_Dock_Area_Left
         '
@@ -1093,7 +1091,6 @@ Partial Class MainSongBookDataForm
         Me.SongsBindingSource.AllowNew = False
         Me.SongsBindingSource.DataMember = "Songs"
         Me.SongsBindingSource.DataSource = GetType(SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.SongsBindingSource.Sort = "SongTitle ASC"
         '
         'MainSongBookDataForm_Fill_Panel
         '
@@ -1650,7 +1647,6 @@ Partial Class MainSongBookDataForm
         '
         Me.GenreBindingSource.DataMember = "Genre"
         Me.GenreBindingSource.DataSource = GetType(SyviRix.ValbeTro.Data.SongBookDBDataSet)
-        Me.GenreBindingSource.Sort = "GenreName ASC"
         '
         'MainSongBookDataForm
         '

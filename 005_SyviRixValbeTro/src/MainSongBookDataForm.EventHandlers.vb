@@ -54,7 +54,9 @@ Partial Public Class MainSongBookDataForm
             ConfigureSongDataControls(Me.SongsByDiscBindingSource)
             ConfigureSynchronizedDiscControls()
 
-            ' Ensure error messages are reset when someone moves records
+            ' Ensure error messages are reset when someone moves records. Mono fills the bound disc
+            ' number box only after this event, so the new disc's number is read into it first.
+            Me.DiscNumberTextBox.DataBindings("Text").ReadValue()
             SetOrClearDiscNumberTextBoxErrorMessage()
 
         Catch ex As System.Exception
@@ -525,7 +527,7 @@ Partial Public Class MainSongBookDataForm
 
         Dim helpIndexSearchStringComboBoxTool As ComboBoxTool = CType(Me.MainUltraToolbarsManager.Tools("Search Help"), ComboBoxTool)
 
-        If helpIndexSearchStringComboBoxTool.Value.ToString = "<Clear Entries>" Then
+        If CStr(helpIndexSearchStringComboBoxTool.Value) = "<Clear Entries>" Then
 
             ClearHelpIndexSearchStrings()
 

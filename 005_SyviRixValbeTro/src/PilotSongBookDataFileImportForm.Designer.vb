@@ -73,8 +73,8 @@ Partial Class PilotSongBookDataFileImportForm
         '
         'OpenFileDialog
         '
-        Me.OpenFileDialog.DefaultExt = "psb"
-        Me.OpenFileDialog.Filter = "Pilot Song Book data files|*.psb"
+        Me.OpenFileDialog.DefaultExt = "sbz"
+        Me.OpenFileDialog.Filter = "Song Book data files|*.sbz"
         Me.OpenFileDialog.Title = "Select the Song Book data file to Import"
         '
         'MainTableLayoutPanel

@@ -102,10 +102,10 @@ Public Class SiglosImporter
     Private Sub SiglosImporterBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs)
         If e.Error Is Nothing Then
 
-            ' The result is converted to the song book schema, then DataSet.Merge adds it to
-            ' the live song book.
+            ' The result is converted to the song book schema with ids past the song book's
+            ' highest, then DataSet.Merge adds it to the live song book.
             Dim siglosSongBook As SiglosSongDatabase = DirectCast(e.Result, SiglosSongDatabase)
-            _SongBookData.Merge(siglosSongBook.ToSongBookDBDataSet)
+            _SongBookData.Merge(siglosSongBook.ToSongBookDBDataSet(_SongBookData.Discs.GetMaxDiscID + 1, _SongBookData.Songs.GetMaxSongID + 1))
             OnSiglosImportComplete()
         Else
             ' The wait cursor is reset only on this error path.

@@ -12,8 +12,8 @@ Imports SyviRix.FileProcessing
     ''' </summary>
     Private _SongBookData As SongBookDBDataSet
     ''' <summary>
-    ''' Only GatherFileExtensionStatistics fills this; it holds deleted rows, songs with no file
-    ''' name or disc path, and songs whose file is not found under any extension.
+    ''' Only GatherFileExtensionStatistics fills this; it holds songs with no file name or disc
+    ''' path, and songs whose file is not found under any extension.
     ''' </summary>
     Private _UnlinkedSongs As New List(Of SongsRow)
     ''' <summary>
@@ -29,8 +29,8 @@ Imports SyviRix.FileProcessing
     Private _TotalLinkedDiscs As Integer = 0
     Private _TotalUnLinkedDiscs As Integer = 0
     ''' <summary>
-    ''' Each song row adds to exactly one of these two, so after one run they sum to
-    ''' Songs.Count.
+    ''' Each song row not deleted adds to exactly one of these two, so after one run they sum
+    ''' to the song count shown.
     ''' </summary>
     Private _TotalLinkedSongs As Integer = 0
     Private _TotalUnlinkedSongs As Integer = 0
@@ -48,11 +48,11 @@ Imports SyviRix.FileProcessing
 
     ''' <summary>
     ''' Call GatherStatistics first, or the dialog gets zero totals and an empty unlinked list;
-    ''' the song and disc counts passed here are raw table counts that include rows marked
-    ''' deleted.
+    ''' the song and disc counts passed here leave out rows marked deleted.
     ''' </summary>
     Friend Sub ShowStatisticsForm()
-        Dim frm As StatisticsForm = New StatisticsForm(_SongBookData.Songs.Count, _SongBookData.Discs.Count, _
+        Dim frm As StatisticsForm = New StatisticsForm(_SongBookData.Songs.Select(String.Empty, String.Empty, DataViewRowState.CurrentRows).Length, _
+                                                               _SongBookData.Discs.Select(String.Empty, String.Empty, DataViewRowState.CurrentRows).Length, _
                                                                _UniqueSongs, _UniqueArtists, _TotalLinkedDiscs, _
                                                                _TotalUnLinkedDiscs, _TotalLinkedSongs, _TotalUnlinkedSongs, _
                                                                _FileExtensionStatistics, _SongBookData, _UnlinkedSongs)
@@ -77,6 +77,12 @@ Imports SyviRix.FileProcessing
             status.UpdateMessage("Please Wait... Gathering File Statistics...")
             status.Show()
             For Each song As SongsRow In _SongBookData.Songs
+                ' Deleted rows are passed over, as in the other passes, because their values cannot
+                ' be read and they are no longer songs of the book.
+                If song.RowState = DataRowState.Deleted Then
+                    status.UpdateProgress()
+                    Continue For
+                End If
                 Dim disc As DiscsRow = song.DiscsRow
                 ' Songs that cannot make a full path are marked unlinked without any file
                 ' check.

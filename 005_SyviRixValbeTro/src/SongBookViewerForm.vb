@@ -824,9 +824,10 @@ Public Class SongBookViewerForm
     ''' <summary>Sets the data source of the report binding source.</summary>
     ''' <remarks></remarks>
     Private Sub SetDataSources()
-        ' With the designer's DataMember "Songs", the report reads the Songs table of the
-        ' rebuilt data set.
+        ' DataMember "Songs" is set again here, as Mono drops the designer's; the report then
+        ' reads the Songs table of the rebuilt data set.
         Me.FlatSongBookBindingSource.DataSource = Me._FlatSongBookData
+        Me.FlatSongBookBindingSource.DataMember = "Songs"
     End Sub
 
     ''' <summary>Runs the song book database conversion process.</summary>

@@ -47,7 +47,11 @@ Public Class SynchronizeFileAndFolderNamesForm
 
         End Get
         Set(ByVal value As Boolean)
-            ZipConversionOptionSet.Value = "ConvertToZip"
+            If value Then
+                ZipConversionOptionSet.Value = "ConvertToZip"
+            ElseIf ConvertToZip Then
+                ZipConversionOptionSet.Value = "NoConversion"
+            End If
         End Set
     End Property
     Public Property ConvertFromZip() As Boolean
@@ -64,7 +68,11 @@ Public Class SynchronizeFileAndFolderNamesForm
 
         End Get
         Set(ByVal value As Boolean)
-            ZipConversionOptionSet.Value = "ConvertFromZip"
+            If value Then
+                ZipConversionOptionSet.Value = "ConvertFromZip"
+            ElseIf ConvertFromZip Then
+                ZipConversionOptionSet.Value = "NoConversion"
+            End If
         End Set
     End Property
 

@@ -84,6 +84,13 @@ Public Class TextProcessor
   ''' </summary>
   Private Shared WithEvents _TextProcessorBackgroundWorker As New System.ComponentModel.BackgroundWorker()
 
+  ''' <summary>
+  ''' The song book of the running job and the copy that its worker changes. The songs are bound to
+  ''' the main form's grids, so only the UI thread may change them: RunWorkerCompleted merges the
+  ''' copy's songs back.
+  ''' </summary>
+  Private Shared _SongBookData, _ProcessedSongBookData As SongBookDBDataSet
+
 #End Region
 
 #Region " Constructors "
@@ -886,11 +893,11 @@ Public Class TextProcessor
 
   Private Shared Function PerformTextProcessingAsync(ByVal songBookData As SongBookDBDataSet, ByVal processingMethod As TextProcessingMethod) As Boolean
 
-    ' Dataset and delegate are bundled because RunWorkerAsync accepts a single argument.
-    Dim data As New TextProcessorData(songBookData, processingMethod)
-
     If _TextProcessorBackgroundWorker.IsBusy = False Then
-      _TextProcessorBackgroundWorker.RunWorkerAsync(data)
+      _SongBookData = songBookData
+      _ProcessedSongBookData = CType(songBookData.Copy(), SongBookDBDataSet)
+      ' Dataset and delegate are bundled because RunWorkerAsync accepts a single argument.
+      _TextProcessorBackgroundWorker.RunWorkerAsync(New TextProcessorData(_ProcessedSongBookData, processingMethod))
 
       Return True
     Else
@@ -1068,7 +1075,14 @@ Public Class TextProcessor
   ''' </summary>
   Private Shared Sub _TextProcessorBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles _TextProcessorBackgroundWorker.RunWorkerCompleted
 
+    ' A failed job has no result to read; its error is reported and the song book stays as it was.
+    If e.Error IsNot Nothing Then
+      Utilities.ReportException(e.Error)
+      Return
+    End If
+
     Dim results As TextProcessorResults = CType(e.Result, TextProcessorResults)
+    _SongBookData.Songs.Merge(_ProcessedSongBookData.Songs)
 
     ShowReport(results.NumberOfArtistsChanged, results.NumberOfSongTitlesChanged)
 

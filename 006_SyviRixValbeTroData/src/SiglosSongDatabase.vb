@@ -9,10 +9,13 @@ Partial Public Class SiglosSongDatabase
 
     ''' <summary>
     ''' Builds a new songbook DataSet from the Song rows, making or reusing one disc per song folder
-    ''' and adding each song to it.
+    ''' and adding each song to it. Disc and song ids start at the given seeds, so the result can
+    ''' be merged into a song book whose ids lie below them.
     ''' </summary>
-    Public Function ToSongBookDBDataSet() As SongBookDBDataSet
+    Public Function ToSongBookDBDataSet(ByVal discIDSeed As Integer, ByVal songIDSeed As Integer) As SongBookDBDataSet
         Dim songBookDB As New SongBookDBDataSet()
+        songBookDB.Discs.DiscIDColumn.AutoIncrementSeed = discIDSeed
+        songBookDB.Songs.SongIDColumn.AutoIncrementSeed = songIDSeed
 
         ' The progress window is sized to the row count and advanced once per row, so its steps
         ' end exactly at the last song; Using disposes it even if a row throws.

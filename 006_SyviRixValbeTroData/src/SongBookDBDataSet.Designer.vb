@@ -81,6 +81,7 @@ Public Class SongBookDBDataSet
                             Throw New Ionic.Zip.ZipException("The archive contains an invalid entry name.")
                         End If
                         entry.Extract(IO.Path.GetTempPath, Ionic.Zip.ExtractExistingFileAction.OverwriteSilently)
+                        psbFilename = targetPath
                     End Using
                     Me.ReadXml(psbFilename, System.Data.XmlReadMode.IgnoreSchema)
                     'delete temp
@@ -279,35 +280,35 @@ Public Class SongBookDBDataSet
                                remarks As String, ByVal path As String) As String
         Dim csvItem As New Text.StringBuilder
         csvItem.Append(""""c)
-        csvItem.Append(artist)
+        csvItem.Append(artist.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(title)
+        csvItem.Append(title.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(genre)
+        csvItem.Append(genre.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(album)
+        csvItem.Append(album.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(discNumber)
+        csvItem.Append(discNumber.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(trackNumber)
+        csvItem.Append(trackNumber.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(remarks)
+        csvItem.Append(remarks.Replace("""", """"""))
         csvItem.Append(""""c)
         csvItem.Append(",")
         csvItem.Append(""""c)
-        csvItem.Append(path)
+        csvItem.Append(path.Replace("""", """"""))
         csvItem.Append(""""c)
         Return csvItem.ToString
     End Function

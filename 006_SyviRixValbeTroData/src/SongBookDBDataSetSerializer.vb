@@ -11,6 +11,7 @@ Public NotInheritable Class SongBookDBDataSetSerializer
         End If
         Dim tempFileName As String = Path.Combine(Path.GetTempPath, Path.GetFileName(fileName))
         Using zip As ZipFile = ZipFile.Read(fileName)
+            tempFileName = Path.Combine(Path.GetTempPath, zip(0).FileName)
             zip(0).Extract(Path.GetTempPath, ExtractExistingFileAction.OverwriteSilently)
         End Using
         Dim result As SongBookDBDataSet

@@ -764,7 +764,8 @@ Public Class FileNameMaskGenerator
 
     ''' <summary>
     ''' Validates only the field that lost focus and then refreshes the preview. The event is never
-    ''' cancelled, so focus can leave a field that has an error.
+    ''' cancelled, so focus can leave a field that has an error. A disabled field, whose element is
+    ''' not in the file name, is skipped: Mono validates every child when the dialog closes.
     ''' </summary>
     Private Sub ComboEditor_Validating(ByVal sender As Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles ArtistComboEditor.Validating, _
                                                                                                                    TitleComboEditor.Validating, _
@@ -773,6 +774,7 @@ Public Class FileNameMaskGenerator
                                                                                                                    IgnoreData1ComboEditor.Validating, _
                                                                                                                    IgnoreData2ComboEditor.Validating
         Dim ultraTextBox As UltraWinEditors.UltraComboEditor = DirectCast(sender, UltraWinEditors.UltraComboEditor)
+        If Not ultraTextBox.Enabled Then Return
         ValidateDataTextEditor(ultraTextBox)
         UpdateFileNameTemplatePreview()
     End Sub

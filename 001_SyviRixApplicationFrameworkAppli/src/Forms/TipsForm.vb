@@ -92,10 +92,11 @@ Friend Class TipsForm
                 _SuppressMarkingTipAsRead = False
 
                 Dim Generator As New Random()
-                ' Random.Next excludes its upper bound, so with 5 tips the start is position 1 to
-                ' 4 and the first tip is never chosen; the move raises CurrentChanged, which
-                ' records that tip.
-                TipsBindingSource.Position = Generator.Next(1, TipsBindingSource.Count)
+                ' Random.Next excludes its upper bound, so with 5 tips the start is position 0 to
+                ' 4. A move raises CurrentChanged, but staying on position 0 does not, so the
+                ' handler is called here to record the tip shown.
+                TipsBindingSource.Position = Generator.Next(0, TipsBindingSource.Count)
+                TipsBindingSource_CurrentChanged(TipsBindingSource, EventArgs.Empty)
 
                 ' Sets the buttons here as well, since the handler skipped them during the
                 ' suppressed binding.

@@ -125,7 +125,7 @@ Partial Class VerifyElementsForm
         Me.TableLayoutPanel2.ColumnCount = 2
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 25.0!))
         Me.TableLayoutPanel2.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Percent, 75.0!))
-        Me.TableLayoutPanel2.Controls.Add(Me.TrackNumberlNumericEditor, 0, 6)
+        Me.TableLayoutPanel2.Controls.Add(Me.TrackNumberlNumericEditor, 1, 6)
         Me.TableLayoutPanel2.Controls.Add(Me.UltraLabel1, 0, 1)
         Me.TableLayoutPanel2.Controls.Add(Me.UltraLabel2, 0, 2)
         Me.TableLayoutPanel2.Controls.Add(Me.UltraLabel3, 0, 3)

@@ -274,6 +274,9 @@ namespace Infragistics.Win.UltraWinGrid
         /// <summary>True when the column shows a field of the bound data.</summary>
         public bool IsBound { get; internal set; }
 
+        /// <summary>Made by the grid for a field of its data (not one of the designer's columns); it goes when the data no longer has that field.</summary>
+        internal bool FromData { get; set; }
+
         /// <summary>The type of the bound field (Object for an unbound column).</summary>
         public Type DataType { get; internal set; } = typeof(object);
 

@@ -92,6 +92,9 @@ namespace Infragistics.Win.UltraWinToolbars
 
         public override System.Drawing.Size GetPreferredSize(System.Drawing.Size constrainingSize) =>
             new System.Drawing.Size(_width, base.GetPreferredSize(constrainingSize).Height);
+
+        // Mono would lay out the owning strip on the finalizer thread and abort: release only on Dispose.
+        protected override void Dispose(bool disposing) { if (disposing) base.Dispose(disposing); }
     }
 
     /// <summary>The box of a text tool: it takes Enter itself (a form's AcceptButton does not get it).</summary>
@@ -215,7 +218,7 @@ namespace Infragistics.Win.UltraWinToolbars
         }
     }
 
-    /// <summary>A date box. Value is a Date, DBNull when the box is empty, else the typed text.</summary>
+    /// <summary>A date box. Value is the raw text (the mask's "/" left out, e.g. "03272010"), DBNull when the box is empty.</summary>
     public class MaskedEditTool : TextBoxTool
     {
         public MaskedEditTool(string key) : base(key) { }
@@ -227,7 +230,7 @@ namespace Infragistics.Win.UltraWinToolbars
             get
             {
                 if (Text.Trim().Length == 0) return DBNull.Value;
-                return DateTime.TryParse(Text, out DateTime date) ? (object)date : Text;
+                return Text.Replace("/", string.Empty).Trim();
             }
             set => Text = value is DateTime date ? date.ToString("d") : value == null || value is DBNull ? string.Empty : value.ToString();
         }

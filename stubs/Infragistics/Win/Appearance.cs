@@ -191,7 +191,8 @@ namespace Infragistics.Win
                 case Label label:
                     label.Image = a.GetImage();
                     label.ImageAlign = a.ImageHAlign == HAlign.Right ? ContentAlignment.MiddleRight : a.ImageHAlign == HAlign.Center ? ContentAlignment.MiddleCenter : ContentAlignment.MiddleLeft;
-                    label.TextAlign = a.GetContentAlignment(label.TextAlign);
+                    // Mono's LinkLabel draws and hit-tests its text only when it is left-aligned.
+                    if (!(label is LinkLabel)) label.TextAlign = a.GetContentAlignment(label.TextAlign);
                     break;
                 case ButtonBase button:
                     button.Image = a.GetImage();
