@@ -95,10 +95,9 @@ Partial Public Class AddCDFromOnlineDataBaseForm
         Dim helpIndexSearchTool As ComboBoxTool = DirectCast(MainUltraToolbarsManager.Tools.Item("Search Help"), ComboBoxTool)
         helpIndexSearchTool.ValueList.ValueListItems.Clear()
         m_HelpIndexSearchStrings.Clear()
-        ' Here the data value is "ClearEntries" while the display text is "<Clear Entries>". The
-        ' list below stores the display text, which is the string that
-        ' InsertHelpIndexSearchStringEntry checks against.
-        helpIndexSearchTool.ValueList.ValueListItems.Insert(0, New ValueListItem("ClearEntries", "<Clear Entries>"))
+        ' The data value and the display text are both "<Clear Entries>", the string that
+        ' SearchHelpTimer_Tick and InsertHelpIndexSearchStringEntry check against.
+        helpIndexSearchTool.ValueList.ValueListItems.Insert(0, New ValueListItem("<Clear Entries>", "<Clear Entries>"))
         m_HelpIndexSearchStrings.Add("<Clear Entries>")
     End Sub
 

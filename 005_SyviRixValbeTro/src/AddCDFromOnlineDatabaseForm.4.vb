@@ -510,7 +510,7 @@ Partial Class AddCDFromOnlineDataBaseForm
         l_MSDNHelpSearchComboBoxTool = CType(MainUltraToolbarsManager.Tools("Search Help"), Infragistics.Win.UltraWinToolbars.ComboBoxTool)
         ' "<Clear Entries>" is a reserved list entry that clears the saved search strings instead
         ' of searching.
-        If l_MSDNHelpSearchComboBoxTool.Value.ToString = "<Clear Entries>" Then
+        If CStr(l_MSDNHelpSearchComboBoxTool.Value) = "<Clear Entries>" Then
             ClearHelpIndexSearchStrings()
         Else
             Dim l_SearchString As String = CType(l_MSDNHelpSearchComboBoxTool, Infragistics.Win.UltraWinToolbars.TextBoxTool).Text
