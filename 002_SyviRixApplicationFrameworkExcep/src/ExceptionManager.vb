@@ -69,43 +69,31 @@ Public Class ExceptionManager
     ''' The message shown first in ExceptionForm; a Detailed manager without one shows the
     ''' exception's type, message and stack trace.
     ''' </summary>
-    Public Property SpecialMessage() As String
+    Public ReadOnly Property SpecialMessage() As String
         Get
             If String.IsNullOrEmpty(m_SpecialMessage) AndAlso m_Type = DisplayType.Detailed AndAlso m_ExceptionObject IsNot Nothing Then
                 Return m_ExceptionObject.ToString
             End If
             Return m_SpecialMessage
         End Get
-        Set(ByVal value As String)
-            m_SpecialMessage = value
-        End Set
     End Property
 
-    Public Property Title() As String
+    Public ReadOnly Property Title() As String
         Get
             Return m_Title
         End Get
-        Set(ByVal value As String)
-            m_Title = value
-        End Set
     End Property
 
-    Public Property Type() As DisplayType
+    Public ReadOnly Property Type() As DisplayType
         Get
             Return m_Type
         End Get
-        Set(ByVal value As DisplayType)
-            m_Type = value
-        End Set
     End Property
 
-    Public Property ExceptionObject() As Exception
+    Public ReadOnly Property ExceptionObject() As Exception
         Get
             Return m_ExceptionObject
         End Get
-        Set(ByVal value As Exception)
-            m_ExceptionObject = value
-        End Set
     End Property
 
     ''' <summary>

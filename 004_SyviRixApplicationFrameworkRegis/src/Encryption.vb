@@ -78,7 +78,7 @@ Namespace Encryption
 
 
     ''' <summary>
-    ''' A hash algorithm chosen by provider.
+    ''' The hash provider that RegistrationUtilities declares; nothing is hashed through it, so it holds no algorithm.
     ''' </summary>
     Public Class Hash
 
@@ -86,10 +86,7 @@ Namespace Encryption
             SHA512
         End Enum
 
-        Private m_Algorithm As HashAlgorithm
-
         Public Sub New(ByVal p As Provider)
-            m_Algorithm = SHA512.Create()
         End Sub
 
     End Class
