@@ -82,6 +82,7 @@ Partial Class ReportProblemForm
         '
         'DescriptionTextBox
         '
+        Me.DescriptionTextBox.AcceptsReturn = True
         Me.DescriptionTextBox.Location = New System.Drawing.Point(12, 123)
         Me.DescriptionTextBox.Multiline = True
         Me.DescriptionTextBox.Name = "DescriptionTextBox"

@@ -37,10 +37,16 @@ Public Class EditImportFileNameTemplateForm
     End Sub
 
     ''' <summary>
+    ''' The mask carried by the editor's MaskConfirmed event, with the Ignore boxes applied.
+    ''' </summary>
+    Private m_ConfirmedFileNameMask As String
+
+    ''' <summary>
     ''' Gets/sets the file name mask.
     ''' </summary>
     Public Property ImportFileNameMask() As String
         Get
+            If m_ConfirmedFileNameMask IsNot Nothing Then Return m_ConfirmedFileNameMask
             Return Me.ImportFileNameMaskEditor.ImportFileNameMask
         End Get
         Set(ByVal value As String)
@@ -88,6 +94,7 @@ Public Class EditImportFileNameTemplateForm
     ''' </summary>
     Private Sub FileNameMaskGuesser_MaskConfirmed(ByVal sender As Object, ByVal e As MaskConfirmedEventArgs) Handles ImportFileNameMaskEditor.MaskConfirmed
         ' Unlike the OK button path, no validation runs here before accepting.
+        m_ConfirmedFileNameMask = e.ConfirmedFileNameMask
         My.Settings.ImportFileNameTemplateEditMode = Me.ImportFileNameMaskEditor.EditMode
         Me.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.Close()

@@ -458,7 +458,7 @@ Public Class IndividualFileNameImportOptionsForm
         ' Only file drops are handled; other dragged data is ignored here, and DragEnter refuses
         ' it.
         If e.Data.GetDataPresent(DataFormats.FileDrop) Then
-            Dim CatalogFileList As System.Collections.Specialized.StringCollection = CType(e.Data, DataObject).GetFileDropList()
+            Dim CatalogFileList As String() = CType(e.Data.GetData(DataFormats.FileDrop), String())
             ' Duplicates and empty names are filtered out as for the open-file dialog.
             AddFileNamesToList(CatalogFileList)
             Me.ValidateFileToImportList()

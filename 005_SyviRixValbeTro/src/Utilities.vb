@@ -335,13 +335,12 @@ Public NotInheritable Class Utilities
 
     ''' <summary>
     ''' Sends every saved layout file to the Recycle Bin, so each grid keeps its current layout the
-    ''' next time LoadUltraGridLayout runs. Grids already open are not changed. The *.Layout.Xml
-    ''' pattern matches the .Layout.xml names written above because Windows file-name matching
-    ''' ignores case.
+    ''' next time LoadUltraGridLayout runs. Grids already open are not changed. The *.Layout.xml
+    ''' pattern matches the names written above.
     ''' </summary>
     Friend Shared Sub ResetUltraGridLayouts()
-        For Each layoutFile As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, FileIO.SearchOption.SearchTopLevelOnly, "*.Layout.Xml")
-            My.Computer.FileSystem.DeleteFile(layoutFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
+        For Each layoutFile As String In My.Computer.FileSystem.GetFiles(My.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, FileIO.SearchOption.SearchTopLevelOnly, "*.Layout.xml")
+            FileIO.FileSystem.DeleteFile(layoutFile, FileIO.UIOption.OnlyErrorDialogs, FileIO.RecycleOption.SendToRecycleBin)
         Next
     End Sub
 

@@ -106,14 +106,14 @@ Public Class ImportJobsTests
     ''' </summary>
     <Fact>
     Public Sub ImportIndividualSongFiles()
-        Dim files As New StringCollection
+        Dim files As New List(Of String)
         For Each name As String In {"SC8100-05 - Queen - Bohemian Rhapsody.cdg", "SC8100-05 - Queen - Bohemian Rhapsody.mp3", "SC8100-06 - Queen - Radio Ga Ga.cdg"}
             files.Add(WriteFile("SC8100/" & name))
         Next
         WhenShown(Of IndividualFileNameImportOptionsForm)(
             Sub(f)
-                Dim drop As New DataObject()
-                drop.SetFileDropList(files)
+                ' Mono hands a file manager's drop over as a String array.
+                Dim drop As New DataObject(DataFormats.FileDrop, files.ToArray())
                 GetType(Control).GetMethod("OnDragDrop", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.FilesToImportListView, {New DragEventArgs(drop, 0, 0, 0, DragDropEffects.Copy, DragDropEffects.Copy)})
                 f.ImportOperation = FileAndFolderImporter.ImportOperationType.Import
                 f.MismatchOptionSet.CheckedIndex = 2
@@ -140,6 +140,24 @@ Public Class ImportJobsTests
         Assert.True(importer.ImportComplete)
         Assert.Equal({"5 Queen - Bohemian Rhapsody", "6 Queen - Radio Ga Ga"}, SongsOf("SC8100"))
         AssertOldSongsIntact()
+    End Sub
+
+    ''' <summary>In the template editor's Basic mode, "This is Correct" with Ignore? ticked gives {Ignore} for that element.</summary>
+    <Fact>
+    Public Sub BasicTemplateHonoursIgnoreBoxes()
+        Dim file As String = WriteFile("SC8100 - 05 Queen - Bohemian Rhapsody.cdg")
+        Dim editor As New EditImportFileNameTemplateForm(_Folder, "{Artist} - {Title}")
+        WhenShown(Of EditImportFileNameTemplateForm)(
+            Sub(f)
+                f.ImportFileNameMaskEditor.EditMode = SyviRix.ImportFileNameMaskEditor.EditModeType.Basic
+                Dim guesser As Control = Find(Of Control)(f, "BasicModeFileNameMaskEditor")
+                DirectCast(guesser, SyviRix.IImportFileNameMaskEditor).SetTestSongFileName(file)
+                Find(Of Infragistics.Win.UltraWinEditors.UltraCheckEditor)(guesser, "IgnoreAlbumCheckEditor").Checked = True
+                Find(Of Button)(guesser, "ThisIsCorrectButton").PerformClick()
+            End Sub)
+
+        Assert.Equal(DialogResult.OK, editor.ShowDialog())
+        Assert.Equal("{Ignore} - {TrackNumber} {Artist} - {Title}", editor.ImportFileNameMask)
     End Sub
 
     ''' <summary>An empty file list and an invalid template are refused; the user cancels and nothing is imported.</summary>

@@ -43,11 +43,11 @@ Public Class OptionsAboutTipsHelpTests
 
 #Region " Helpers "
 
-    ''' <summary>Runs the action once on the first shown form of type T whose caption ends so.</summary>
+    ''' <summary>Runs the action once on the newest shown form of type T whose caption ends so.</summary>
     Private Sub WhenShown(Of T As Form)(ByVal action As Action(Of T), Optional ByVal caption As String = "")
         Dim poll As New Timer With {.Interval = 100}
         AddHandler poll.Tick, Sub()
-                                  Dim f As T = Application.OpenForms.OfType(Of T)().FirstOrDefault(Function(x) x.Visible AndAlso x.Text.EndsWith(caption))
+                                  Dim f As T = Application.OpenForms.OfType(Of T)().LastOrDefault(Function(x) x.Visible AndAlso x.Text.EndsWith(caption))
                                   If f Is Nothing Then Return
                                   poll.Dispose()
                                   Try
@@ -119,14 +119,25 @@ Public Class OptionsAboutTipsHelpTests
 
     ''' <summary>
     ''' OK from the main window: the auto-save timer follows the interval; the drag option, the
-    ''' default title and a setting Options leaves alone are kept over a reload.
+    ''' default title and a setting Options leaves alone are kept over a reload. Reset Grids
+    ''' deletes the saved grid layouts when the main window closes.
     ''' </summary>
     <Fact>
     Public Sub OptionsOkFromTheMainWindowSetsTimerDragAndDefaultTitle()
         Dim drag As Boolean = AppMy.Settings.DragAllFilesOption
         Dim helpFile As String = AppMy.Settings.HelpFileName
+        Dim layout As String = Path.Combine(AppMy.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, "SongsUltraGrid.Layout.xml")
+        IO.File.WriteAllText(layout, "<layout/>")
         Using main As New MainSongBookDataForm
+            GetType(Form).GetEvent("Shown").RemoveEventHandler(main, [Delegate].CreateDelegate(GetType(EventHandler), main, "MainSongBookDataForm_Shown"))
+            WhenShown(Of Form)(Sub(t) Press(t, "Continue Trial"), "Trial Version")
+            main.Show()
+            CallPrivate(main, "CreateNewDataFile")
             WhenShown(Of OptionsForm)(Sub(f)
+                                          WhenShown(Of Form)(Sub(m) m.Close(), AppMy.Application.Info.ProductName)
+                                          f.MainTabControl.SelectedTab = f.MainTabControl.Tabs("Grids")
+                                          f.ResetGridsButton.PerformClick()
+                                          f.MainTabControl.SelectedTab = f.MainTabControl.Tabs(0)
                                           f.AutoSaveCheckBox.Checked = True
                                           f.AutoSaveIntervalNumericEditor.Value = 3
                                           f.MainTabControl.SelectedTab = f.MainTabControl.Tabs(1)
@@ -139,6 +150,10 @@ Public Class OptionsAboutTipsHelpTests
             Assert.Null(_Failure)
             Assert.True(main.AutoSaveTimer.Enabled)
             Assert.Equal(3 * 60000, main.AutoSaveTimer.Interval)
+            Assert.True(IO.File.Exists(layout))
+            main.Close()
+            Assert.False(IO.File.Exists(layout))
+            ApplicationGlobals.g_RevertToDefaultGridLayouts = False
         End Using
         AppMy.Settings.Reload()
         Assert.Equal(Not drag, AppMy.Settings.DragAllFilesOption)

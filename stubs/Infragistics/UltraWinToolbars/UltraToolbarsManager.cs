@@ -13,7 +13,7 @@ using Infragistics.StandIn.Internal;
 
 namespace Infragistics.Win.UltraWinToolbars
 {
-    public class UltraToolbarsManager : Component, ISupportInitialize, IPersistComponentSettings
+    public class UltraToolbarsManager : Component, ISupportInitialize, IPersistComponentSettings, IMessageFilter
     {
         private readonly List<KeyValuePair<Control, string>> _contextMenuRequests = new List<KeyValuePair<Control, string>>();
         private readonly Dictionary<string, ContextMenuStrip> _contextMenus = new Dictionary<string, ContextMenuStrip>(StringComparer.OrdinalIgnoreCase);
@@ -197,32 +197,29 @@ namespace Infragistics.Win.UltraWinToolbars
             if (form != null && !string.IsNullOrEmpty(Ribbon.Caption)) form.Text = Ribbon.Caption;
         }
 
-        /// <summary>Runs a tool's SharedProps.Shortcut from the form's keys, whether or not a menu shows the tool.</summary>
+        /// <summary>Runs a tool's SharedProps.Shortcut from the keys of any control of the form (a grid's
+        /// edit box too), whether or not a menu shows the tool.</summary>
         private void HookShortcuts()
         {
             _keyForm = Tools.Any(t => t.SharedProps.Shortcut != Shortcut.None) ? ContainerForm : null;
-            if (_keyForm == null) return;
-            _keyForm.KeyPreview = true;
-            _keyForm.KeyDown += OnFormKeyDown;
+            if (_keyForm != null) Application.AddMessageFilter(this);
         }
 
-        private void OnFormKeyDown(object sender, KeyEventArgs e)
+        bool IMessageFilter.PreFilterMessage(ref Message m)
         {
-            if (e.Handled || e.KeyData == Keys.None) return;
-            foreach (ToolBase tool in Tools)
-            {
-                if ((Keys)tool.SharedProps.Shortcut != e.KeyData || !tool.SharedProps.Enabled) continue;
-                e.Handled = e.SuppressKeyPress = true;
-                tool.PerformClick();
-                return;
-            }
+            const int WM_KEYDOWN = 0x100, WM_SYSKEYDOWN = 0x104;
+            if ((m.Msg != WM_KEYDOWN && m.Msg != WM_SYSKEYDOWN) || Control.FromChildHandle(m.HWnd)?.FindForm() != _keyForm) return false;
+            Keys keyData = (Keys)(int)m.WParam | Control.ModifierKeys;
+            ToolBase tool = Tools.FirstOrDefault(t => (Keys)t.SharedProps.Shortcut == keyData && t.SharedProps.Enabled);
+            tool?.PerformClick();
+            return tool != null;
         }
 
         protected override void Dispose(bool disposing)
         {
             if (disposing)
             {
-                if (_keyForm != null) _keyForm.KeyDown -= OnFormKeyDown;
+                if (_keyForm != null) Application.RemoveMessageFilter(this);
                 foreach (ContextMenuStrip menu in _contextMenus.Values) menu.Dispose();
             }
             base.Dispose(disposing);

@@ -14,12 +14,13 @@ namespace Infragistics.Win.UltraWinEditors
     {
         private readonly NumericUpDown _box = new NumericUpDown { Dock = DockStyle.Fill, Minimum = int.MinValue, Maximum = int.MaxValue };
         private object _minValue = int.MinValue, _maxValue = int.MaxValue;
+        private bool _changing;
 
         public UltraNumericEditor()
         {
             Controls.Add(_box);
             Height = _box.Height;
-            _box.ValueChanged += (s, e) => OnValueChanged(EventArgs.Empty);
+            _box.ValueChanged += (s, e) => { _changing = true; OnValueChanged(EventArgs.Empty); _changing = false; };
         }
 
         /// <summary>Raised when Value changes.</summary>
@@ -27,7 +28,9 @@ namespace Infragistics.Win.UltraWinEditors
 
         public object Value
         {
-            get => decimal.ToInt32(_box.Value);
+            // Mono's NumericUpDown may leave typed text out of Value: the text is read first, except while
+            // ValueChanged is raised (the text is then written after it).
+            get => decimal.ToInt32(!_changing && decimal.TryParse(_box.Text, out decimal typed) ? Clamp(typed) : _box.Value);
             set => _box.Value = Clamp(value == null || value is DBNull ? 0m : Convert.ToDecimal(value));
         }
 
