@@ -24,7 +24,7 @@ Public Class CDImportTests
     Private ReadOnly _Server As Process
     Private ReadOnly _Address As String = "127.0.0.1:" & FreePort()
     Private ReadOnly _Seen As New List(Of String)
-    Private ReadOnly _Guard As New Timer With {.Interval = 30000}
+    Private ReadOnly _Guard As Timer = StartGuard()
 
     Public Sub New()
         Dim stubs As String = StubsFolder()
@@ -53,12 +53,6 @@ Public Class CDImportTests
             WhenShown(Of Form)(Sub(f) f.Close(), Function(f) f.GetType().Name = "TrialMessageForm")
             SyviRix.ValbeTro.Utilities.LoadRegistrationInformation()
         End If
-        ' A dialog left open would block the test for good: close every form after 30 seconds.
-        AddHandler _Guard.Tick, Sub()
-                                    _Guard.Stop()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList() : f.Close() : Next
-                                End Sub
-        _Guard.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -81,19 +75,6 @@ Public Class CDImportTests
         FreePort = CType(listener.LocalEndpoint, IPEndPoint).Port
         listener.Stop()
     End Function
-
-    ''' <summary>Runs the action once an open form of this kind shows, while modal code waits for it.</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal action As Action(Of T), Optional ByVal fits As Func(Of T, Boolean) = Nothing)
-        Dim poll As New Timer With {.Interval = 200}
-        AddHandler poll.Tick, Sub()
-                                  Dim form As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))
-                                  If form IsNot Nothing Then
-                                      poll.Dispose()
-                                      action(form)
-                                  End If
-                              End Sub
-        poll.Start()
-    End Sub
 
     ''' <summary>Closes the next message box, noting its caption.</summary>
     Private Sub AnswerMessageBox()

@@ -17,18 +17,12 @@ Public Class ImportJobsTests
     Private ReadOnly _Folder As String = Path.Combine(Path.GetTempPath(), "ImportJobsTests-" & Guid.NewGuid().ToString("N"))
     Private ReadOnly _Book As SongBookDBDataSet = NewBook("SC1001", "SC1002")
     Private ReadOnly _OldSongs As String() = SongRows()
-    Private ReadOnly _Guard As New Timer With {.Interval = 30000}
+    Private ReadOnly _Guard As Timer = StartGuard()
     Private Shared ReadOnly AppName As String = SyviRix.ValbeTro.Utilities.GetResolvedApplicationName()
 
     Public Sub New()
         Directory.CreateDirectory(_Folder)
         If ApplicationGlobals.g_EventLogger Is Nothing Then ApplicationGlobals.g_EventLogger = New EventLogger(Path.Combine(_Folder, "log.txt"), 100000)
-        ' A dialog left open would block for good: close every form after 30 seconds.
-        AddHandler _Guard.Tick, Sub()
-                                    _Guard.Stop()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList() : f.Close() : Next
-                                End Sub
-        _Guard.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
@@ -64,19 +58,6 @@ Public Class ImportJobsTests
 
     Private Sub AssertOldSongsIntact()
         Assert.Equal(_OldSongs, SongRows().Take(_OldSongs.Length))
-    End Sub
-
-    ''' <summary>Runs the action once a visible form that fits is open, while modal code waits for it.</summary>
-    Private Shared Sub WhenShown(Of T As Form)(ByVal action As Action(Of T), Optional ByVal fits As Func(Of T, Boolean) = Nothing)
-        Dim poll As New Timer With {.Interval = 200}
-        AddHandler poll.Tick, Sub()
-                                  Dim form As T = Application.OpenForms.OfType(Of T).FirstOrDefault(Function(f) f.Visible AndAlso (fits Is Nothing OrElse fits(f)))
-                                  If form IsNot Nothing Then
-                                      poll.Dispose()
-                                      action(form)
-                                  End If
-                              End Sub
-        poll.Start()
     End Sub
 
     ''' <summary>Notes and closes the message box with the given caption, as the user's OK does.</summary>

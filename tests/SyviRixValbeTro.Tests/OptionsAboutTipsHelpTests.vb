@@ -17,7 +17,7 @@ Public Class OptionsAboutTipsHelpTests
     Implements IDisposable
 
     Private ReadOnly _UserFiles As New Dictionary(Of String, Byte())
-    Private ReadOnly _Guard As New Timer With {.Interval = 30000}
+    Private ReadOnly _Guard As Timer = StartGuard()
     Private _Failure As Exception
 
     Public Sub New()
@@ -26,12 +26,6 @@ Public Class OptionsAboutTipsHelpTests
             Dim file As String = Path.Combine(AppMy.Computer.FileSystem.SpecialDirectories.CurrentUserApplicationData, name)
             _UserFiles(file) = If(IO.File.Exists(file), IO.File.ReadAllBytes(file), Nothing)
         Next
-        ' A dialog left open would block the test for good: close every form after 30 seconds.
-        AddHandler _Guard.Tick, Sub()
-                                    _Guard.Stop()
-                                    For Each f As Form In Application.OpenForms.Cast(Of Form).Reverse().ToList() : f.Close() : Next
-                                End Sub
-        _Guard.Start()
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
