@@ -350,6 +350,15 @@ Partial Class AddCDFromOnlineDataBaseForm
     End Sub
 
     ''' <summary>
+    ''' Under Mono a Sort on the disc's songs sorts only the list of that moment, and is refused
+    ''' while there is no disc, so each new list of a disc's songs is sorted by track as it comes.
+    ''' </summary>
+    Private Sub SongsByDiscBindingSource_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs) Handles SongsByDiscBindingSource.ListChanged
+        Dim l_SongsOfDisc As DataView = TryCast(SongsByDiscBindingSource.List, DataView)
+        If e.ListChangedType = ListChangedType.Reset AndAlso l_SongsOfDisc IsNot Nothing AndAlso l_SongsOfDisc.Sort = String.Empty Then SongsByDiscBindingSource.Sort = "TrackNumber ASC"
+    End Sub
+
+    ''' <summary>
     ''' The position box is one-based, so Position 0 shows "1".
     ''' </summary>
     Private Sub DiscBindingSource_PositionChanged(sender As Object, e As EventArgs) Handles DiscsBindingSource.PositionChanged

@@ -640,11 +640,29 @@ Partial Public Class MainSongBookDataForm
         ' of the disc tool bar
         BuildQuickDiscSelectValueList()
 
+        ' Under Mono the disc's songs stay on the empty list they had while there was no disc when
+        ' the first disc comes in through the table, as an import adds it: resetting the disc list
+        ' attaches them to that disc.
+        If e.ListChangedType = ListChangedType.ItemAdded AndAlso Not TypeOf SongsByDiscBindingSource.List Is DataView Then DiscsBindingSource.ResetBindings(False)
+
         ' When we add a disc, we need to switch to that disc
         DiscsBindingSource.Position = e.NewIndex
 
         ' Write error status
         SetOrClearDiscNumberTextBoxErrorMessage()
+    End Sub
+
+    ''' <summary>
+    ''' Under Mono a Sort on the disc's songs sorts only the list of that moment, and is refused
+    ''' while there is no disc, so each new list of a disc's songs is sorted by track as it comes;
+    ''' a list once sorted keeps what ClearDataSourceSortStrings sets.
+    ''' </summary>
+    Private Sub SongsByDiscBindingSource_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs) Handles SongsByDiscBindingSource.ListChanged
+        Static l_SortedSongsOfDisc As DataView
+        If e.ListChangedType = ListChangedType.Reset AndAlso TypeOf SongsByDiscBindingSource.List Is DataView AndAlso SongsByDiscBindingSource.List IsNot l_SortedSongsOfDisc Then
+            l_SortedSongsOfDisc = CType(SongsByDiscBindingSource.List, DataView)
+            SongsByDiscBindingSource.Sort = "TrackNumber ASC"
+        End If
     End Sub
 
 #End Region

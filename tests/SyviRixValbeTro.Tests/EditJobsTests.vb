@@ -152,6 +152,29 @@ Public Class EditJobsTests
         Assert.Equal(10, Book.Songs.Select().Length)
     End Sub
 
+    ''' <summary>The first disc that an import adds to an empty book shows its songs, and Add New Song adds to it.</summary>
+    <Fact>
+    Public Sub FirstImportedDiscOfAnEmptyBookListsItsSongs()
+        Run("CreateNewDataFile")
+        Dim disc As SongBookDBDataSet.DiscsRow = Book.Discs.AddDiscsRow("", "", "KB100", "Party Pack", Now)
+        Book.Songs.AddSongsRow("Queen", 1, disc, "Bohemian Rhapsody", "", Now, "", Book.Genre(0), False)
+        Book.Songs.AddSongsRow("ABBA", 2, disc, "Waterloo", "", Now, "", Book.Genre(0), False)
+        For Each configure As String In {"ConfigureDataControlsBasedOnNumberOfRecords", "ConfigureDataControlsBasedOnChangedDataState", "ConfigureControlsBasedOnView"} : Run(configure) : Next
+        Assert.Equal("Bohemian Rhapsody,Waterloo", Titles(_Form.SongsUltraGrid))
+        Click(_Form.MainUltraToolbarsManager, "Add New Song")
+        Assert.Equal(3, _Form.SongsByDiscBindingSource.Count)
+    End Sub
+
+    ''' <summary>Each disc's songs are listed in track order, also after a move to another disc and back.</summary>
+    <Fact>
+    Public Sub DiscSongsAreListedInTrackOrder()
+        For Each song As SongBookDBDataSet.SongsRow In Book.Discs(1).GetSongsRows() : song.TrackNumber = song.TrackNumber Mod 3 + 1 : Next
+        Click(_Form.DiscViewUltraToolbarsManager, "MoveNext")
+        Click(_Form.DiscViewUltraToolbarsManager, "MovePrevious")
+        Click(_Form.DiscViewUltraToolbarsManager, "MoveNext")
+        Assert.Equal("Song 4,Song 2,Song 3", Titles(_Form.SongsUltraGrid))
+    End Sub
+
     ''' <summary>Delete Song in the song view sets its button from the song view's songs, not the current disc's.</summary>
     <Fact>
     Public Sub DeleteSongInSongViewKeepsItsButtonForTheSongView()
