@@ -659,8 +659,9 @@ Partial Public Class MainSongBookDataForm
     ''' </summary>
     Private Sub SongsByDiscBindingSource_ListChanged(ByVal sender As Object, ByVal e As ListChangedEventArgs) Handles SongsByDiscBindingSource.ListChanged
         Static l_SortedSongsOfDisc As DataView
-        If e.ListChangedType = ListChangedType.Reset AndAlso TypeOf SongsByDiscBindingSource.List Is DataView AndAlso SongsByDiscBindingSource.List IsNot l_SortedSongsOfDisc Then
-            l_SortedSongsOfDisc = CType(SongsByDiscBindingSource.List, DataView)
+        Dim l_SongsOfDisc As DataView = TryCast(SongsByDiscBindingSource.List, DataView)
+        If e.ListChangedType = ListChangedType.Reset AndAlso l_SongsOfDisc IsNot Nothing AndAlso l_SongsOfDisc IsNot l_SortedSongsOfDisc Then
+            l_SortedSongsOfDisc = l_SongsOfDisc
             SongsByDiscBindingSource.Sort = "TrackNumber ASC"
         End If
     End Sub
