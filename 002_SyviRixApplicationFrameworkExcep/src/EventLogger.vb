@@ -14,6 +14,10 @@ Public Class EventLogger
     ''' </summary>
     Private m_EventLogContent As String
 
+    ' Set when an existing file could not be read at construction; its text is loaded before
+    ' the next rewrite of the file.
+    Private m_LoadFailed As Boolean
+
 #End Region
 
 
@@ -42,7 +46,7 @@ Public Class EventLogger
                 ' until the first write.
                 m_EventLogContent = My.Computer.FileSystem.ReadAllText(eventLogPath)
             Catch ex As Exception
-                'ignore...
+                m_LoadFailed = True
             End Try
 
         End If
@@ -260,6 +264,8 @@ Public Class EventLogger
         ' Write failures are swallowed, so the in-memory text can hold entries the file lacks;
         ' a later successful write restores them, since it writes the full text.
         Try
+            If m_LoadFailed AndAlso File.Exists(Me.EventLogPath) Then m_EventLogContent = File.ReadAllText(Me.EventLogPath) & m_EventLogContent
+            m_LoadFailed = False
             File.WriteAllText(Me.EventLogPath, m_EventLogContent)
         Catch ex As Exception
             'ignore...
