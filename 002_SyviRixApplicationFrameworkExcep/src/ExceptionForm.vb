@@ -58,13 +58,14 @@ Friend Class ExceptionForm
     ''' dialog returns.
     ''' </summary>
     Private Sub ReportProblemButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ReportProblemButton.Click
-        Dim frm As New ReportProblemForm(m_ThisExceptionManager)
+        Using frm As New ReportProblemForm(m_ThisExceptionManager)
 
-        If frm.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then
-            Me.Close()
-        Else
-            Me.Close()
-        End If
+            If frm.ShowDialog() = System.Windows.Forms.DialogResult.Cancel Then
+                Me.Close()
+            Else
+                Me.Close()
+            End If
+        End Using
     End Sub
 
 End Class
