@@ -40,9 +40,12 @@ Friend NotInheritable Class CDDataImportUtilities
 
     Friend Shared Sub EjectCD(ByVal driveLetter As Char)
         Dim cdRomDrive As New CDServices.CDDrive()
-        cdRomDrive.Open(driveLetter)
-        cdRomDrive.EjectCD()
-        cdRomDrive.Dispose()
+        Try
+            cdRomDrive.Open(driveLetter)
+            cdRomDrive.EjectCD()
+        Finally
+            cdRomDrive.Dispose()
+        End Try
     End Sub
 
     ''' <summary>
