@@ -17,8 +17,8 @@ Public Class CddbImporter : Implements IDisposable
   Private m_disposed As Boolean = False
   Private m_DriveLetter As Char
   ''' <summary>
-  ''' Opened by LoadCD on each import and kept until Dispose, because the query is built from this
-  ''' drive's disc.
+  ''' Opened by LoadCD on each import and kept until the next import or Dispose, because the
+  ''' query is built from this drive's disc.
   ''' </summary>
   Private m_Drive As CDDrive
   ''' <summary>
@@ -292,6 +292,9 @@ Public Class CddbImporter : Implements IDisposable
 
     ' A new drive object is created on every call and kept in m_Drive for the query that
     ' follows.
+    If Not m_Drive Is Nothing Then
+      m_Drive.Dispose()
+    End If
     m_Drive = New CDDrive
 
     If Not m_Drive.Open(m_DriveLetter) Then
