@@ -110,12 +110,13 @@ Imports Microsoft.VisualBasic.FileIO
     ''' merge options.
     ''' </summary>
     Friend Sub BeginImportProcess()
-      Dim dialog As New CsvFileImportForm
+      Using dialog As New CsvFileImportForm
 
-      If dialog.ShowDialog() = DialogResult.OK Then
-        ImportOrMergeFromCsvFile(dialog.CsvFileName, dialog.FieldOrder, _
-        dialog.ImportOperation, dialog.MergeOptions)
-      End If
+        If dialog.ShowDialog() = DialogResult.OK Then
+          ImportOrMergeFromCsvFile(dialog.CsvFileName, dialog.FieldOrder, _
+          dialog.ImportOperation, dialog.MergeOptions)
+        End If
+      End Using
     End Sub
 
     ''' <summary>
