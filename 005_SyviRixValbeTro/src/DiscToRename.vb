@@ -43,6 +43,7 @@ Public Class DiscToRename : Implements IEquatable(Of DiscToRename)
         ' title can name only one folder: if the first step leaves "A\B", the result is "AB".
         Dim result As New Text.StringBuilder(FileAndFolderRenamer.GetPathWithInvalidCharactersRemoved(m_NewDiscTitle))
         result.Replace(Path.DirectorySeparatorChar, String.Empty)
+        result.Replace(Path.AltDirectorySeparatorChar, String.Empty)
         Return result.ToString
       End Get
     End Property
