@@ -65,7 +65,8 @@ Public Class EditGenreForm
     Private Sub ConfigureNavigationToolbar(ByVal bindingSource As BindingSource)
 
         ' Sets the Enabled state of each tool from the row count and the current position. It is
-        ' only called from UpdateCurrentPosition, so the states refresh when the position changes.
+        ' called from UpdateCurrentPosition and the ListChanged handler, so the states refresh when
+        ' the position or the list changes.
         With UltraToolbarsManager
 
             ' Three cases: an empty list allows only AddNew, a single row disables all movement,
@@ -337,8 +338,10 @@ Public Class EditGenreForm
 
     Private Sub GenreBindingSource_ListChanged(ByVal sender As Object, ByVal e As System.ComponentModel.ListChangedEventArgs) Handles GenreBindingSource.ListChanged
         Dim bindingSource As BindingSource = CType(sender, BindingSource)
-        ' Only the count caption is refreshed here. The button states follow position changes.
+        ' The count caption and the button states are refreshed here, since the count can change
+        ' while the position stays the same.
         UpdateRecordCount(bindingSource)
+        ConfigureNavigationToolbar(bindingSource)
     End Sub
 
 
