@@ -332,8 +332,9 @@ Public Class IndividualFileNameImportOptionsForm
                 Dim ext As String = System.IO.Path.GetExtension(filename).ToLower()
                 Dim iconLoc As String = _IconsInfo(ext).ToString()
                 If Not String.IsNullOrEmpty(iconLoc) Then
-                    Dim thisIcon As Icon = FileTypeIcon.RegisteredFileType.ExtractIconFromFile(iconLoc, False)
-                    newItem.Appearance.Image = thisIcon.ToBitmap()
+                    Using thisIcon As Icon = FileTypeIcon.RegisteredFileType.ExtractIconFromFile(iconLoc, False)
+                        newItem.Appearance.Image = thisIcon.ToBitmap()
+                    End Using
                 End If
             Catch ex As Exception
                 ' An icon failure is only logged; the item is still added below, with no image of
