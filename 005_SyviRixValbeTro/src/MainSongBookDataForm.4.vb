@@ -50,7 +50,7 @@ Partial Public Class MainSongBookDataForm
             If My.Computer.FileSystem.FileExists(fileNameAndPath) Then
                 Dim isOpeningOldSbFile As Boolean = False
                 Try
-                    Select Case Path.GetExtension(fileNameAndPath)
+                    Select Case Path.GetExtension(fileNameAndPath).ToLower
                         ' The newer formats are loaded directly by the data set's path
                         ' constructor.
                         Case ".psb", ".sbz"

@@ -80,7 +80,7 @@ Public Class PilotSongBookImporter
         If importForm.ShowDialog() = DialogResult.OK Then
 
             'Now we need to validate the data file is a valid Pilot data file. If not, share this with the user.
-            If IO.Path.GetExtension(importForm.SongBookFileName).EndsWith(My.Settings.MyDataFileExtension) = True Then
+            If IO.Path.GetExtension(importForm.SongBookFileName).EndsWith(My.Settings.MyDataFileExtension, StringComparison.OrdinalIgnoreCase) = True Then
                 Dim mergeSongBook As SongBookDBDataSet = Nothing
                 Try
                     ' Only XmlException is caught here, which leaves mergeSongBook as Nothing;

@@ -99,7 +99,8 @@ Public Class FileJobsTests
 
     ''' <summary>
     ''' An opened book joins the recent files; after the window closes and a new one loads, the
-    ''' entry reopens it. The file was renamed after it was written, as a user's copy would be.
+    ''' entry reopens it. The file was renamed after it was written, as a user's copy would be. A
+    ''' copy whose extension is in upper case opens too.
     ''' </summary>
     <Fact>
     Public Sub OpenedBookReopensFromRecentFilesAfterRestart()
@@ -119,6 +120,10 @@ Public Class FileJobsTests
         Assert.Equal(2, Book.Discs.Count)
         Assert.Equal(6, Book.Songs.Count)
         Assert.StartsWith("Copy of Party.sbz - ", _Form.Text)
+
+        IO.File.Copy(file, Path.Combine(_Folder, "PARTY.SBZ"))
+        Run("OpenDataFile", Path.Combine(_Folder, "PARTY.SBZ"))
+        Assert.StartsWith("PARTY.SBZ - ", _Form.Text)
     End Sub
 
     ''' <summary>A legacy book opens after its notice, then Save As shows the trial reminder.</summary>
