@@ -28,8 +28,8 @@ Partial Public Class OptionsForm
     ''' </summary>
     Friend Sub New()
         InitializeComponent()
-        _DefaultSettingsDataBase = Data.SongBookSettingsHelper.GetDefaultSongBookSettings
         Try
+            _DefaultSettingsDataBase = Data.SongBookSettingsHelper.GetDefaultSongBookSettings
             ' If the helper returns Nothing, a new SongBookSettings is used instead.
             ' GetSettingValue is then called on that object with the fallback values given by
             ' ConfigureSettingTextBoxes and ConfigureSongBookStyleComboBox.
