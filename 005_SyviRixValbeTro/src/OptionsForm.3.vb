@@ -83,16 +83,17 @@ Partial Public Class OptionsForm
       Using genres As New SongBookDBDataSet.GenreDataTable
         genres.Merge(defaults.Genre)
 
-        Dim f As New EditGenreForm(genres)
-        If f.ShowDialog = Windows.Forms.DialogResult.OK Then
+        Using f As New EditGenreForm(genres)
+          If f.ShowDialog = Windows.Forms.DialogResult.OK Then
 
-          ' Only on OK are the edited rows merged into a new GenreDefaults set and saved, and
-          ' the Using blocks dispose of every data set.
-          Using newGenres As New GenreDefaults
-            newGenres.Merge(genres)
-            DefaultGenresHelper.SaveGenreDefaults(newGenres)
-          End Using
-        End If
+            ' Only on OK are the edited rows merged into a new GenreDefaults set and saved, and
+            ' the Using blocks dispose of every data set.
+            Using newGenres As New GenreDefaults
+              newGenres.Merge(genres)
+              DefaultGenresHelper.SaveGenreDefaults(newGenres)
+            End Using
+          End If
+        End Using
 
       End Using
     End Using
