@@ -75,40 +75,41 @@ Public Class PilotSongBookImporter
     ''' </summary>
     Friend Sub BeginImportProcess()
 
-        Dim importForm As New PilotSongBookDataFileImportForm
+        Using importForm As New PilotSongBookDataFileImportForm
 
-        If importForm.ShowDialog() = DialogResult.OK Then
+            If importForm.ShowDialog() = DialogResult.OK Then
 
-            'Now we need to validate the data file is a valid Pilot data file. If not, share this with the user.
-            If IO.Path.GetExtension(importForm.SongBookFileName).EndsWith(My.Settings.MyDataFileExtension, StringComparison.OrdinalIgnoreCase) = True Then
-                Dim mergeSongBook As SongBookDBDataSet = Nothing
-                Try
-                    ' Only XmlException is caught here, which leaves mergeSongBook as Nothing;
-                    ' other load errors propagate to the caller.
-                    mergeSongBook = New SongBookDBDataSet(importForm.SongBookFileName)
+                'Now we need to validate the data file is a valid Pilot data file. If not, share this with the user.
+                If IO.Path.GetExtension(importForm.SongBookFileName).EndsWith(My.Settings.MyDataFileExtension, StringComparison.OrdinalIgnoreCase) = True Then
+                    Dim mergeSongBook As SongBookDBDataSet = Nothing
+                    Try
+                        ' Only XmlException is caught here, which leaves mergeSongBook as Nothing;
+                        ' other load errors propagate to the caller.
+                        mergeSongBook = New SongBookDBDataSet(importForm.SongBookFileName)
 
-                Catch ex As System.Xml.XmlException
-                    Dim errMessage As String = String.Format("'{0}' does not appear to be a valid {1} data file.  Please select a valid data file ('{2}' file extension) and try again.", _
-                                                             IO.Path.GetFileName(importForm.SongBookFileName), GetResolvedApplicationName(), My.Settings.MyDataFileExtension)
+                    Catch ex As System.Xml.XmlException
+                        Dim errMessage As String = String.Format("'{0}' does not appear to be a valid {1} data file.  Please select a valid data file ('{2}' file extension) and try again.", _
+                                                                 IO.Path.GetFileName(importForm.SongBookFileName), GetResolvedApplicationName(), My.Settings.MyDataFileExtension)
+
+                        MessageBox.Show(errMessage, GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        g_EventLogger.AddExceptionInformation(ex, "Invalid song book data file selected for import.")
+
+                    End Try
+
+                    ' Skips the import when loading failed.
+                    If mergeSongBook Is Nothing = False Then
+                        ImportOrMergeAPilotSongBook(mergeSongBook, importForm.ImportOperation, importForm.MergeOptions)
+                    End If
+
+                Else
+                    Dim errMessage As String = String.Format("This process is only inteded to import from another {0} data file ('{1}' file extension).  Please select a valid data file and try again.", _
+                                                             GetResolvedApplicationName(), My.Settings.MyDataFileExtension)
 
                     MessageBox.Show(errMessage, GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Error)
-                    g_EventLogger.AddExceptionInformation(ex, "Invalid song book data file selected for import.")
 
-                End Try
-
-                ' Skips the import when loading failed.
-                If mergeSongBook Is Nothing = False Then
-                    ImportOrMergeAPilotSongBook(mergeSongBook, importForm.ImportOperation, importForm.MergeOptions)
                 End If
-
-            Else
-                Dim errMessage As String = String.Format("This process is only inteded to import from another {0} data file ('{1}' file extension).  Please select a valid data file and try again.", _
-                                                         GetResolvedApplicationName(), My.Settings.MyDataFileExtension)
-
-                MessageBox.Show(errMessage, GetResolvedApplicationName(), MessageBoxButtons.OK, MessageBoxIcon.Error)
-
             End If
-        End If
+        End Using
     End Sub
 
     ''' <summary>
