@@ -59,9 +59,8 @@ Public Class SongBookViewerForm
     Private _SongBookData As SongBookDBDataSet
 
     ''' <summary>
-    ''' Flattened songs the report binds to. The background worker rebuilds this object in place
-    ''' on every reload, and it is handed to FlatSongBookBindingSource when the worker
-    ''' completes.
+    ''' Flattened songs the report binds to. When the background worker completes, this object
+    ''' is rebuilt in place from the worker's result and handed to FlatSongBookBindingSource.
     ''' </summary>
     Private _FlatSongBookData As SongBookFlat
 
@@ -187,16 +186,16 @@ Public Class SongBookViewerForm
         comboBoxTool.ValueList.ValueListItems.Clear()
         Me._HelpIndexSearchStrings.Clear()
 
-        ' This item's data value is "ClearEntries" while its display text is "<Clear
-        ' Entries>". The mirror list stores the display text.
-        comboBoxTool.ValueList.ValueListItems.Insert(0, New ValueListItem("ClearEntries", "<Clear Entries>"))
+        ' This item's data value and display text are both "<Clear Entries>". The mirror list
+        ' stores the display text.
+        comboBoxTool.ValueList.ValueListItems.Insert(0, New ValueListItem("<Clear Entries>", "<Clear Entries>"))
         Me._HelpIndexSearchStrings.Add("<Clear Entries>")
     End Sub
 
     ''' <summary>
     ''' Caps the history. Once a collection holds 21 items, the one at index 20 is removed,
-    ''' leaving 20; the following insert brings it back to 21. Each collection is trimmed on its
-    ''' own count.
+    ''' leaving 20; the following insert brings it back to 21. The mirror list drops the same
+    ''' text the combo drops.
     ''' </summary>
     Private Sub CheckHelpIndexSearchStringCount()
         Dim comboBoxTool As ComboBoxTool
@@ -204,6 +203,7 @@ Public Class SongBookViewerForm
         comboBoxTool = CType(Me.MainUltraToolbarsManager.Tools("Search Help"), ComboBoxTool)
 
         If comboBoxTool.ValueList.ValueListItems.Count = 21 Then
+            Me._HelpIndexSearchStrings.Remove(comboBoxTool.ValueList.ValueListItems(20).DisplayText)
             comboBoxTool.ValueList.ValueListItems.RemoveAt(20)
         End If
 
@@ -1046,11 +1046,11 @@ Public Class SongBookViewerForm
                 Me.RefreshTimer.Stop()
                 Me.RefreshTimer.Start()
             Case "SongBookSubTitle"
-                Dim textBoxTool As TextBoxTool
+                Dim comboBoxTool As ComboBoxTool
 
-                textBoxTool = CType(Me.MainUltraToolbarsManager.Tools("SongBookSubTitle"), TextBoxTool)
+                comboBoxTool = CType(Me.MainUltraToolbarsManager.Tools("SongBookSubTitle"), ComboBoxTool)
 
-                Me._SongBookData.SongBookSettings.SaveSetting("SongBookSubTitle", textBoxTool.Text)
+                Me._SongBookData.SongBookSettings.SaveSetting("SongBookSubTitle", comboBoxTool.Text)
 
                 Me.RefreshTimer.Stop()
                 Me.RefreshTimer.Start()
@@ -1143,7 +1143,7 @@ Public Class SongBookViewerForm
 #Region " Background Worker Event Handlers "
 
     ''' <summary>
-    ''' Runs on a worker thread. It rebuilds the flat songs with the current case and, unless
+    ''' Runs on a worker thread. It converts the songs with the current case and, unless
     ''' ShowAllSongs is set, keeps only songs after the saved filter date.
     ''' </summary>
     Private Sub DatabaseConversionBackgroundWorker_DoWork(ByVal sender As System.Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DatabaseConversionBackgroundWorker.DoWork
@@ -1151,6 +1151,26 @@ Public Class SongBookViewerForm
         Dim showAllSongs As Boolean
 
         showAllSongs = Me._SongBookData.SongBookSettings.GetSettingValue("ShowAllSongs", True)
+
+        If showAllSongs Then
+            e.Result = Me._SongBookData.ToSongBookFlat(Me.CaseStyle)
+        Else
+            filterDate = Me._SongBookData.SongBookSettings.GetSettingValue("FilterDate", Date.MinValue)
+
+            e.Result = Me._SongBookData.ToSongBookFlat(filterDate, Me.CaseStyle)
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' Runs after DoWork finishes: rebuilds the flat data from the result, binds it, renders
+    ''' the report, then ends the wait cursor.
+    ''' </summary>
+    Private Sub DatabaseConversionBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles DatabaseConversionBackgroundWorker.RunWorkerCompleted
+        If e.Error IsNot Nothing Then
+            Application.UseWaitCursor = False
+            Utilities.ReportException(e.Error, Me, "")
+            Return
+        End If
 
         ' The data set is emptied and kept rather than replaced, so the binding source keeps
         ' its object. AcceptChanges commits the removals.
@@ -1161,24 +1181,10 @@ Public Class SongBookViewerForm
             Me._FlatSongBookData.AcceptChanges()
         End If
 
-        If showAllSongs Then
-            ' Merge with preserveChanges True copies the converted rows into the emptied
-            ' table.
-            Me._FlatSongBookData.Merge(Me._SongBookData.ToSongBookFlat(Me.CaseStyle), True)
-        Else
-            filterDate = Me._SongBookData.SongBookSettings.GetSettingValue("FilterDate", Date.MinValue)
-
-            Me._FlatSongBookData.Merge(Me._SongBookData.ToSongBookFlat(filterDate, Me.CaseStyle), True)
-        End If
-
+        ' Merge with preserveChanges True copies the converted rows into the emptied table.
+        Me._FlatSongBookData.Merge(CType(e.Result, DataSet), True)
         Me._FlatSongBookData.AcceptChanges()
-    End Sub
 
-    ''' <summary>
-    ''' Runs after DoWork finishes: binds the rebuilt data, renders the report, then ends the
-    ''' wait cursor.
-    ''' </summary>
-    Private Sub DatabaseConversionBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles DatabaseConversionBackgroundWorker.RunWorkerCompleted
         Me.SetDataSources()
         Me.RefreshReport()
 
