@@ -174,10 +174,12 @@ Friend Class StatisticsForm
         If Me._UnlinkedSongs.Count > 0 Then
 
             ' Create new instance of the form.
-            Dim songsForm As New ShowSongDataForm(Me._SongData, Me._UnlinkedSongs)
+            Using songsForm As New ShowSongDataForm(Me._SongData, Me._UnlinkedSongs)
 
-            ' Show the form.
-            songsForm.ShowDialog()
+                ' Show the form.
+                songsForm.ShowDialog()
+
+            End Using
 
         End If
 
