@@ -151,6 +151,9 @@ Public Class SynchronizeFileAndFolderNamesForm
 #Region "Control Event Procedures"
 
     Private Sub okButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles okButton.Click
+        If Not IsFormValid() Then
+            Exit Sub
+        End If
         DialogResult = Windows.Forms.DialogResult.OK
         Me.Close()
 
@@ -164,14 +167,15 @@ Public Class SynchronizeFileAndFolderNamesForm
 
     Private Sub editOutputFileNameMaskButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles editOutputFileNameMaskButton.Click
         ' The edit dialog starts from the current mask.
-        Dim EditOutputFileNameMaskForm As EditOutputFileNameMaskForm = New EditOutputFileNameMaskForm(outputFileNameMaskTextBox.Text)
-        If EditOutputFileNameMaskForm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            ' The OnPropertyChanged binding pushes the new text into the OutputFileNameMask
-            ' setting; validation runs only after OK, so Cancel leaves both the text and the error
-            ' unchanged.
-            outputFileNameMaskTextBox.Text = EditOutputFileNameMaskForm.OutputFileNameMask
-            ValidateOutputFileNameMaskTextBox()
-        End If
+        Using EditOutputFileNameMaskForm As EditOutputFileNameMaskForm = New EditOutputFileNameMaskForm(outputFileNameMaskTextBox.Text)
+            If EditOutputFileNameMaskForm.ShowDialog = Windows.Forms.DialogResult.OK Then
+                ' The OnPropertyChanged binding pushes the new text into the OutputFileNameMask
+                ' setting; validation runs only after OK, so Cancel leaves both the text and the error
+                ' unchanged.
+                outputFileNameMaskTextBox.Text = EditOutputFileNameMaskForm.OutputFileNameMask
+                ValidateOutputFileNameMaskTextBox()
+            End If
+        End Using
 
     End Sub
 
