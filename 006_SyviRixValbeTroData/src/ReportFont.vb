@@ -62,10 +62,17 @@ Public Class ReportFont
         Else
             FontDecoration = "None"
         End If
-        FontColor = fromColor.ToKnownColor.ToString
+        If fromColor.IsKnownColor Then
+            FontColor = fromColor.ToKnownColor.ToString
+        Else
+            FontColor = String.Format("#{0:X2}{1:X2}{2:X2}", fromColor.R, fromColor.G, fromColor.B)
+        End If
     End Sub
 
     Public Function ToColor() As Drawing.Color
+        If FontColor IsNot Nothing AndAlso FontColor.StartsWith("#") Then
+            Return Drawing.ColorTranslator.FromHtml(FontColor)
+        End If
         Return Drawing.Color.FromName(FontColor)
     End Function
 
