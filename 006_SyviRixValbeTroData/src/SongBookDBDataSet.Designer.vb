@@ -61,7 +61,7 @@ Public Class SongBookDBDataSet
         If String.IsNullOrEmpty(filename) Then Throw New ArgumentNullException(filename)
         If Not My.Computer.FileSystem.FileExists(filename) Then Throw New IO.FileNotFoundException("File not found.", filename)
         'Load the data from file
-        Select Case IO.Path.GetExtension(filename)
+        Select Case IO.Path.GetExtension(filename).ToLowerInvariant()
             Case ".psb"
                 Me.ReadXml(filename, System.Data.XmlReadMode.IgnoreSchema)
 
@@ -105,7 +105,7 @@ Public Class SongBookDBDataSet
 
     Public Sub ToFile(ByVal fileName As String)
         Try
-            Select Case IO.Path.GetExtension(fileName)
+            Select Case IO.Path.GetExtension(fileName).ToLowerInvariant()
                 Case ".psb"
                     'Write the dataset contents to the specified file.
                     Me.WriteXml(fileName, System.Data.XmlWriteMode.WriteSchema)
@@ -127,6 +127,9 @@ Public Class SongBookDBDataSet
 
                 Case ".sb"
                     SongBookDBDataSetSerializer.SerializeSongBookDBDataSet(fileName, Me)
+
+                Case Else
+                    Throw New ApplicationException("Invalid file type.  Only 'psb', 'sbz' or 'sb' files can be saved.")
             End Select
 
         Catch ex As Exception
@@ -143,7 +146,7 @@ Public Class SongBookDBDataSet
     Public Function ToSongBookFlat(Optional ByVal style As SongBookDisplayStyle = SongBookDisplayStyle.Normal) As SongBookFlat
         Dim flatDB As New SongBookFlat
         For Each row As SongBookDBDataSet.SongsRow In Me.Songs
-            If Not row.HideInSongBook Then
+            If row.RowState <> DataRowState.Deleted AndAlso Not row.HideInSongBook Then
                 Dim uniqueid As Integer = 0
                 Dim discTitle As String = ""
                 Dim albumTitle As String = ""
@@ -188,7 +191,7 @@ Public Class SongBookDBDataSet
     Public Function ToSongBookFlat(ByVal filterDate As Date, Optional ByVal style As SongBookDisplayStyle = SongBookDisplayStyle.Normal) As SongBookFlat
         Dim flatDB As New SongBookFlat
         For Each row As SongBookDBDataSet.SongsRow In Me.Songs
-            If Not row.HideInSongBook Then
+            If row.RowState <> DataRowState.Deleted AndAlso Not row.HideInSongBook Then
                 Dim uniqueid As Integer = 0
                 Dim discTitle As String = ""
                 Dim albumTitle As String = ""
@@ -2025,7 +2028,8 @@ Public Class SongBookDBDataSet
             Dim trackNum As Integer = 0
             For Each row As SongsRow In Me
                 If row.RowState <> DataRowState.Deleted AndAlso _
-                   row.IsTrackNumberNull = False Then
+                   row.IsTrackNumberNull = False AndAlso _
+                   row.IsDiscIDNull = False Then
                     If row.DiscID = discID Then
                         If row.TrackNumber > trackNum Then trackNum = row.TrackNumber
                     End If
@@ -2057,7 +2061,7 @@ Public Class SongBookDBDataSet
                                           ByVal toGenreID As Integer)
             Try
                 For Each song As SongsRow In Me
-                    If song.RowState <> DataRowState.Deleted Then
+                    If song.RowState <> DataRowState.Deleted AndAlso song.IsDiscIDNull = False Then
                         If song.DiscID = discID Then song.GenreID = toGenreID
                     End If
                 Next

@@ -13,8 +13,9 @@ Public Class SongBookViewerTests
 
     ''' <summary>
     ''' The grouping combo holds the files' groupings, on Title (the saved layout); choosing Artist
-    ''' regroups the songs under each artist with the "By Artist" subtitle, hidden songs left out
-    ''' and the trial note shown; turning on the date filter and typing a date drops the older songs.
+    ''' regroups the songs under each artist with the "By Artist" subtitle, hidden songs and a song
+    ''' deleted since the last save left out and the trial note shown; turning on the date filter and
+    ''' typing a date drops the older songs.
     ''' </summary>
     <Fact>
     Public Sub ViewerListsTheSongsGroupedAsChosenWithTheTrialNote()
@@ -37,6 +38,9 @@ Public Class SongBookViewerTests
         book.Songs.AddSongsRow("Abba", 2, pop, "Dancing Queen", "", #6/1/2010#, "", book.Genre(0), False)
         book.Songs.AddSongsRow("Hidden", 3, pop, "Secret Song", "", #6/1/2010#, "", book.Genre(0), True)
         book.SongBookSettings.SaveSetting("SongBookTitle", "Karaoke Night")
+        book.Songs.AddSongsRow("Abba", 4, pop, "Deleted Song", "", #6/1/2010#, "", book.Genre(0), False)
+        book.Songs.AcceptChanges()
+        book.Songs(5).Delete()
 
         ' As the main window's View Song Book does.
         Dim viewer As New SongBookViewerForm(book, "/songs/Karaoke.sbz")
