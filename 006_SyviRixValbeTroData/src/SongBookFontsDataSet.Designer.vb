@@ -568,6 +568,7 @@ Public Class SongBookFontsDataSet
                 value = row.Value.ToString
                 val = defaultValue
                 If (Boolean.TryParse(value, val) = False) Then
+                    val = defaultValue
                     row.Value = defaultValue.ToString
                     Me.AcceptChanges()
                 End If
@@ -590,6 +591,7 @@ Public Class SongBookFontsDataSet
                 value = row.Value.ToString
                 val = defaultValue
                 If (Integer.TryParse(value, val) = False) Then
+                    val = defaultValue
                     row.Value = defaultValue.ToString
                     Me.AcceptChanges()
                 End If
