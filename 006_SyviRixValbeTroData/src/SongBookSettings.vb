@@ -31,7 +31,8 @@ Partial Class SongBookSettings
             ' The schema is written ahead of the rows, but the loading constructor ignores it.
             Me.WriteXml(filePath, System.Data.XmlWriteMode.WriteSchema)
         Catch ex As Exception
-            'do nothing...
+            ' A failed write reaches the caller as the original exception.
+            Throw
         End Try
     End Sub
 
