@@ -99,7 +99,7 @@ Public Class FileExtensionSelector
             If IsOtherChecked Then categories.Add(FileExtensionCategoryType.Other)
             ' When no box is ticked, a zero-length array is returned instead of Nothing, so
             ' callers can always check Length, as IsValid does.
-            If categories.Count = 0 Then
+            If categories.Count = 0 OrElse _Extensions Is Nothing Then
                 Dim empty(-1) As String
                 Return empty
             End If
