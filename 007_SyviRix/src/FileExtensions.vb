@@ -157,7 +157,7 @@ Public Class FileExtensions
     ' neighbour check per item finds them.
     Me.Sort()
     Dim changes As Boolean = False
-    For i As Integer = 0 To Me.Count - 2
+    For i As Integer = 0 To Me.Count - 1
 
       If String.IsNullOrEmpty(Me.Item(i).Extension) Then
         Me.RemoveAt(i)
@@ -167,7 +167,7 @@ Public Class FileExtensions
         Exit For
       End If
 
-      If Me.Item(i).Extension = Me.Item(i + 1).Extension Then
+      If i < Me.Count - 1 AndAlso Me.Item(i).Extension = Me.Item(i + 1).Extension Then
         Me.RemoveAt(i + 1)
         changes = True
         Exit For
@@ -221,6 +221,7 @@ Public Class FileExtensions
           Catch ex As ArgumentNullException
           Catch ex As ArgumentException
           Catch ex As InvalidCastException
+          Catch ex As IndexOutOfRangeException
           End Try
         End While
 
