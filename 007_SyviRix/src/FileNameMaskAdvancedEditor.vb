@@ -174,10 +174,13 @@ Public Class FileNameMaskAdvancedEditor
     ''' </summary>
     Private Sub ValidateTestSongFileTextBox()
 
-        ' The test is on text only: the typed path must begin with the root string as stored. For
+        ' The test is on text only: the typed path must begin with the root string as stored,
+        ' followed by a directory separator. For
         ' example, with root C:\Karaoke, C:\Karaoke\Pop\a.mp3 passes this step and then has to
         ' exist on disk.
-        If Not Me.TestSongFileTextBox.Text.StartsWith(Me._RootDirectory) Then
+        Dim rootPrefix As String = Me._RootDirectory
+        If Not rootPrefix.EndsWith(Path.DirectorySeparatorChar.ToString()) Then rootPrefix &= Path.DirectorySeparatorChar.ToString()
+        If Not Me.TestSongFileTextBox.Text.StartsWith(rootPrefix) Then
             Me.errorProvider.SetError(Me.TestSongFileTextBox, "Test song file must exist within the specified root directory (" & Me._RootDirectory & ") or one of its sub directories.")
         Else
             If Not My.Computer.FileSystem.FileExists(Me.TestSongFileTextBox.Text) Then
