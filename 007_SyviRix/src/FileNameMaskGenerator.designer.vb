@@ -155,7 +155,7 @@ Partial Class FileNameMaskGenerator
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreAlbumCheckEditor, 3, 2)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.AlbumComboEditor, 2, 2)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IsAlbumPresentCheckEditor, 1, 2)
-        Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreTitleCheckEditor, 4, 1)
+        Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreTitleCheckEditor, 3, 1)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.TitleComboEditor, 2, 1)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IsTitlePresentCheckEditor, 1, 1)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreArtistCheckEditor, 3, 0)
