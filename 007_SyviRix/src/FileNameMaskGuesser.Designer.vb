@@ -121,7 +121,7 @@ Partial Class FileNameMaskGuesser
         Me.DetermineDataTableLayoutPanel.ColumnStyles.Add(New System.Windows.Forms.ColumnStyle(System.Windows.Forms.SizeType.Absolute, 66.0!))
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.ArtistTextEditor, 1, 0)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreAlbumCheckEditor, 2, 2)
-        Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreTitleCheckEditor, 3, 1)
+        Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreTitleCheckEditor, 2, 1)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.IgnoreArtistCheckEditor, 2, 0)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.UltraFormattedLinkLabel1, 0, 0)
         Me.DetermineDataTableLayoutPanel.Controls.Add(Me.UltraFormattedLinkLabel2, 0, 1)
