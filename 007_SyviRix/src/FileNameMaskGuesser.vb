@@ -378,6 +378,9 @@ Public Class FileNameMaskGuesser
     Private Sub ThisIsCorrectButton_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ThisIsCorrectButton.Click
         ' The confirmation carries the template at the current index plus the three Ignore flags
         ' to handlers of MaskConfirmed.
+        If _CommonFileNameMasksCurrentIndex >= FileNameMask.CommonFileNameMasks.Count Then
+            Exit Sub
+        End If
         Dim args As New MaskConfirmedEventArgs(FileNameMask.CommonFileNameMasks(_CommonFileNameMasksCurrentIndex), IgnoreArtistCheckEditor.Checked, IgnoreTitleCheckEditor.Checked, IgnoreAlbumCheckEditor.Checked)
         OnMaskConfirmed(args)
     End Sub
