@@ -300,7 +300,7 @@ Namespace FileProcessing
             Dim maskString As String = Me.fileNameMaskValue
 
             ' rightIndex starts at 0, the Integer default, so the loop always runs at least once.
-            ' It ends after the pass that finds no '}' left in the remaining text.
+            ' It ends after the pass that finds no '{' or no '}' left in the remaining text.
             While Not rightIndex = -1
                 leftIndex = maskString.IndexOf("{")
                 rightIndex = maskString.IndexOf("}")
@@ -313,8 +313,8 @@ Namespace FileProcessing
                     list.Add(maskString.Substring(0, leftIndex))
                     maskString = maskString.Substring(rightIndex + 1)
                 ElseIf leftIndex = -1 Then
-                    list.Add(maskString.Substring(rightIndex + 1))
-                    maskString = maskString.Substring(rightIndex + 1)
+                    list.Add(maskString)
+                    rightIndex = -1
                 End If
             End While
 
@@ -389,9 +389,17 @@ Namespace FileProcessing
                 hasInvalidCharacters = True
             End If
 
-            ' GetMaskElements can throw ArgumentException for some brace orders, e.g. "a}b{c}",
-            ' and the exception passes through this function instead of becoming a result value.
-            Dim elements As List(Of String) = GetMaskElements(fileNameMask)
+            ' GetMaskElements can throw ArgumentException for some brace orders, e.g. "a}b{c}";
+            ' such a mask is reported as a result value instead of passing the exception on.
+            Dim elements As List(Of String)
+            Try
+                elements = GetMaskElements(fileNameMask)
+            Catch ex As ArgumentException
+                If hasInvalidCharacters Then
+                    Return FileNameMaskValidationResult.ContainsInvalidCharacters
+                End If
+                Return FileNameMaskValidationResult.ContainsInvalidMaskElements
+            End Try
 
             ' Any braced text that is not exactly one of the six element strings counts as
             ' invalid. List.Contains compares strings by default equality, so case matters and
