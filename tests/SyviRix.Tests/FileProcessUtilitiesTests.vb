@@ -4,13 +4,15 @@ Imports SyviRix.FileProcessing
 Public Class FileProcessUtilitiesTests
 
     ''' <summary>
-    ''' A known song extension is replaced; any other text after a dot stays part of the name.
+    ''' A known song extension is replaced, whatever its case; any other text after a dot stays part
+    ''' of the name.
     ''' </summary>
     <Fact>
     Public Sub ChangeExtensionReplacesOnlySongExtensions()
         Assert.Equal("Old.cdg", FileProcessUtilities.ChangeExtension("Old.mp3", "cdg"))
         Assert.Equal("Mr. Smith.zip", FileProcessUtilities.ChangeExtension("Mr. Smith", ".zip"))
         Assert.Equal("Old.zip", FileProcessUtilities.ChangeExtension("Old", ".zip"))
+        Assert.Equal("Old.cdg", FileProcessUtilities.ChangeExtension("Old.MCG", "cdg"))
     End Sub
 
     ''' <summary>

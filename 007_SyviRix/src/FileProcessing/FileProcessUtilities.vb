@@ -172,7 +172,7 @@ Public Class FileProcessUtilities
         Dim zipFileName As String
 
         'Validate the filename
-        If zipFilePath.EndsWith(".zip") Then
+        If zipFilePath.EndsWith(".zip", StringComparison.OrdinalIgnoreCase) Then
             zipFileName = zipFilePath
         Else
             zipFileName = ChangeExtension(zipFilePath, ".zip")
@@ -213,7 +213,6 @@ Public Class FileProcessUtilities
                             Return message
                     End Select
                 Next
-                zipFile.Dispose()
                 successful = True
                 message = String.Empty
                 Return message
@@ -221,6 +220,8 @@ Public Class FileProcessUtilities
                 successful = False
                 message = String.Format("ERROR - Could not analyze zip file. - ({0})", ex.Message)
                 Return message
+            Finally
+                zipFile.Dispose()
             End Try
         Else
             successful = False
@@ -239,7 +240,7 @@ Public Class FileProcessUtilities
         Dim message As String
 
         'Validate the filename
-        If zipFilePath.EndsWith(".zip") Then
+        If zipFilePath.EndsWith(".zip", StringComparison.OrdinalIgnoreCase) Then
             zipFileName = zipFilePath
         Else
             zipFileName = ChangeExtension(zipFilePath, ".zip")
@@ -260,11 +261,12 @@ Public Class FileProcessUtilities
                 ' GetDirectoryName of the archive path is the target folder. This is the same
                 ' folder RenameFiles and ZipKaraokeFiles work in.
                 zipFile.ExtractAll(System.IO.Path.GetDirectoryName(zipFileName), ExtractExistingFileAction.OverwriteSilently)
-                zipFile.Dispose()
             Catch ex As Exception
                 successful = False
                 message = String.Format("ERROR - Unable to extract zip file. - ({0})", ex.Message)
                 Return message
+            Finally
+                zipFile.Dispose()
             End Try
 
             Try
@@ -317,11 +319,12 @@ Public Class FileProcessUtilities
                 ' Save commits the entry names before the file is renamed. If the file rename then
                 ' fails, the archive keeps its new entry names under its old file name.
                 zipFile.Save()
-                zipFile.Dispose()
             Catch ex As Exception
                 successful = False
                 message = String.Format("ERROR - Unable to rename files within the zip file. - ({0})", ex.Message)
                 Return message
+            Finally
+                zipFile.Dispose()
             End Try
 
             Try
@@ -404,6 +407,7 @@ Public Class FileProcessUtilities
                 ' Originals are deleted only after a successful save. A failed delete stops the
                 ' loop, so the files after it stay beside the archive.
                 zipFile.Save()
+                zipFile.Dispose()
                 Try
                     For Each file As String In filesToDelete
                         My.Computer.FileSystem.DeleteFile(file)
@@ -427,7 +431,7 @@ Public Class FileProcessUtilities
 
     ''' <summary>
     ''' Accepts the extension with or without a dot. The current extension is replaced only when it
-    ''' is in ValidMusicFileExtensions, matched exactly with case; otherwise the text after the last
+    ''' is in ValidMusicFileExtensions, matched without regard to case; otherwise the text after the last
     ''' dot is kept as part of the name and the new extension is appended. Examples: "Old.mp3" with
     ''' "cdg" gives "Old.cdg"; "Mr. Smith" with ".zip" gives "Mr. Smith.zip"; "Old" gives "Old.zip".
     ''' A null or empty name gives an empty string.
@@ -447,7 +451,7 @@ Public Class FileProcessUtilities
             Dim existingExtension As String = Path.GetExtension(filename)
             ' Length 4 means a dot plus three characters, which every entry in the list has, so
             ' longer tails such as ". Smith" are never replaced.
-            If existingExtension.Length = 4 AndAlso ValidMusicFileExtensions.Contains(existingExtension) Then
+            If existingExtension.Length = 4 AndAlso ValidMusicFileExtensions.Contains(existingExtension.ToLowerInvariant()) Then
                 Return Path.ChangeExtension(filename, extension)
             Else
                 'only want to add the extension, as we assume file name is not intended to be a file extension/type.
@@ -459,14 +463,14 @@ Public Class FileProcessUtilities
     End Function
 
     ''' <summary>
-    ''' Builds a new list on every call. Sorted, the order is .bin, .cdg, .kar, .kma, .mp3, .ogg,
+    ''' Builds a new list on every call. Sorted, the order is .bin, .cdg, .kar, .kma, .mcg, .mp3, .ogg,
     ''' .wav, .wma, .zip. Within these files only membership is tested.
     ''' </summary>
     Public Shared ReadOnly Property ValidMusicFileExtensions() As List(Of String)
         Get
             'Array of valid files sorted alphabetically.
             'CAUTION!!  THIS SORT ALSO DEFINES THE FILE EXTENSION PRIORITY FOR PROCESSING.
-            Dim musicFiles() As String = {".zip", ".mp3", ".wma", ".kma", ".kar", ".ogg", ".wav", ".cdg", ".bin"}
+            Dim musicFiles() As String = {".zip", ".mp3", ".wma", ".kma", ".kar", ".ogg", ".wav", ".cdg", ".mcg", ".bin"}
             Array.Sort(Of String)(musicFiles)
             Return New List(Of String)(musicFiles)
         End Get
