@@ -180,6 +180,7 @@ Namespace FileProcessing
             _IgnoreDelimeterProblems = ignoreDelimiterProblems
             FileToProcess = fromFile
             Me._OutputFileNameMask = outputFileNameMask
+            Me._InputFileNameMask = inputFileNameMask
             Me._ProcessMethod = processMethod
             ExtractDiscNumber(FileToProcess)
             ExtractFileNameElements(FileToProcess, inputFileNameMask)
