@@ -2,8 +2,8 @@ Imports Infragistics.Win.Misc
 
 Namespace FileProcessing
 ''' <summary>
-''' Owns one StatusForm for its whole life. The form closes itself once progress reaches 100
-''' percent, or when Dispose is called.
+''' Owns one StatusForm for its whole life. The form closes itself once the last file is
+''' counted, or when Dispose is called.
 ''' </summary>
 Public Class StatusMessenger : Implements IDisposable
 
@@ -100,9 +100,9 @@ Public Class StatusMessenger : Implements IDisposable
                     m_StatusForm.ProgressBar.Value = x
                     m_PreviousProgress = x
                 End If
-                ' Exactly 100 closes and disposes the form, so finishing the last file ends the
+                ' Reaching the total closes and disposes the form, so finishing the last file ends the
                 ' progress display with no separate call.
-                If x = 100 Then
+                If filesProcessed = m_TotalFiles Then
                     Dispose()
                 End If
             End If
@@ -126,7 +126,7 @@ Public Class StatusMessenger : Implements IDisposable
 
     ' This code added by Visual Basic to correctly implement the disposable pattern.
     Protected Overridable Sub Dispose(ByVal disposing As Boolean)
-        ' The flag makes repeat calls, such as the automatic one at 100 percent followed by a
+        ' The flag makes repeat calls, such as the automatic one after the last file followed by a
         ' caller's Dispose, close the form only once.
         If Not Me.disposedValue Then
             If disposing Then
