@@ -113,7 +113,11 @@ Public Class UnprocessedFile
 
         Try
             ' Use .NET's built-in classes to get the path into its components
-            FilePath = Path.GetDirectoryName(completeFilePathAndName) & "\"
+            Dim strDirectory As String = Path.GetDirectoryName(completeFilePathAndName)
+            If strDirectory IsNot Nothing AndAlso strDirectory.Length = 0 Then
+                strDirectory = "."
+            End If
+            FilePath = strDirectory & "\"
             RootFileName = Path.GetFileNameWithoutExtension(completeFilePathAndName)
             Dim strExtension As String = Path.GetExtension(completeFilePathAndName)
             ' GetExtension returns the dot with the extension, or an empty string; the dot is
