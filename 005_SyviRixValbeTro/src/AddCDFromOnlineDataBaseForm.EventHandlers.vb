@@ -296,8 +296,9 @@ Partial Class AddCDFromOnlineDataBaseForm
                 ' The dataset's own Genre table is handed to the dialog. The dialog result is only
                 ' logged, and nothing is accepted or rejected here.
                 Dim l_GenresDataTable As SongBookDBDataSet.GenreDataTable = m_ThisSongDatabase.Genre
-                Dim l_EditGenresForm As New EditGenreForm(l_GenresDataTable)
-                l_Result = l_EditGenresForm.ShowDialog
+                Using l_EditGenresForm As New EditGenreForm(l_GenresDataTable)
+                    l_Result = l_EditGenresForm.ShowDialog
+                End Using
                 If l_Result = Windows.Forms.DialogResult.OK Then
                     g_EventLogger.AddEntry("Edit Genres complete.")
                 Else

@@ -22,14 +22,15 @@ Public Class SiglosImporter
     Private _Worker As New ComponentModel.BackgroundWorker
 
     Friend Sub BeginImportProcess()
-        Dim importForm As New SiglosDataFileImportForm
+        Using importForm As New SiglosDataFileImportForm
 
-        If importForm.ShowDialog() = DialogResult.OK Then
-            ' The chosen file name becomes the worker's argument. RunWorkerAsync throws
-            ' InvalidOperationException if an earlier import on this instance is still
-            ' running.
-            _Worker.RunWorkerAsync(importForm.SiglosDataFileName)
-        End If
+            If importForm.ShowDialog() = DialogResult.OK Then
+                ' The chosen file name becomes the worker's argument. RunWorkerAsync throws
+                ' InvalidOperationException if an earlier import on this instance is still
+                ' running.
+                _Worker.RunWorkerAsync(importForm.SiglosDataFileName)
+            End If
+        End Using
     End Sub
 
     ''' <summary>
