@@ -103,16 +103,13 @@ Partial Public Class AddCDFromOnlineDataBaseForm
 
     ''' <summary>
     ''' When the combo holds exactly 21, its item at index 20 is removed from the combo and its text
-    ''' from the list. The list also loses its item at index 20 if it still holds exactly 21.
+    ''' from the list.
     ''' </summary>
     Private Overloads Sub CheckHelpIndexSearchStringCount()
         Dim helpIndexSearchTool As ComboBoxTool = DirectCast(MainUltraToolbarsManager.Tools.Item("Search Help"), ComboBoxTool)
         If helpIndexSearchTool.ValueList.ValueListItems.Count = 21 Then
             m_HelpIndexSearchStrings.Remove(helpIndexSearchTool.ValueList.ValueListItems(20).DisplayText)
             helpIndexSearchTool.ValueList.ValueListItems.RemoveAt(20)
-        End If
-        If m_HelpIndexSearchStrings.Count = 21 Then
-            m_HelpIndexSearchStrings.RemoveAt(20)
         End If
     End Sub
 

@@ -187,16 +187,10 @@ Partial Public Class MainSongBookDataForm
 
 #Region "Message    Lint-SomeDayFixThisMethod-6371: The following statement contains a magic number: 20"
 
-        Dim removedText As String = Nothing
-
         If searchTool.ValueList.ValueListItems.Count = 21 Then
-            removedText = searchTool.ValueList.ValueListItems(20).DisplayText
+            ' The history list drops the same text as the combo, so both hold the same searches.
+            _HelpIndexSearchStrings.Remove(searchTool.ValueList.ValueListItems(20).DisplayText)
             searchTool.ValueList.ValueListItems.RemoveAt(20)
-        End If
-
-        ' The history list drops the same text as the combo, so both hold the same searches.
-        If removedText IsNot Nothing Then
-            _HelpIndexSearchStrings.Remove(removedText)
         End If
 
 #End Region

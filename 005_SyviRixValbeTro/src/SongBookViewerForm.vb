@@ -193,9 +193,8 @@ Public Class SongBookViewerForm
     End Sub
 
     ''' <summary>
-    ''' Caps the history. Once a collection holds 21 items, the one at index 20 is removed,
-    ''' leaving 20; the following insert brings it back to 21. The mirror list drops the same
-    ''' text the combo drops.
+    ''' Caps the history. Once the combo holds 21 items, the one at index 20 is removed, leaving
+    ''' 20; the following insert brings it back to 21. The mirror list drops the same text.
     ''' </summary>
     Private Sub CheckHelpIndexSearchStringCount()
         Dim comboBoxTool As ComboBoxTool
@@ -205,10 +204,6 @@ Public Class SongBookViewerForm
         If comboBoxTool.ValueList.ValueListItems.Count = 21 Then
             Me._HelpIndexSearchStrings.Remove(comboBoxTool.ValueList.ValueListItems(20).DisplayText)
             comboBoxTool.ValueList.ValueListItems.RemoveAt(20)
-        End If
-
-        If Me._HelpIndexSearchStrings.Count = 21 Then
-            Me._HelpIndexSearchStrings.RemoveAt(20)
         End If
     End Sub
 
@@ -1168,7 +1163,7 @@ Public Class SongBookViewerForm
     Private Sub DatabaseConversionBackgroundWorker_RunWorkerCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.RunWorkerCompletedEventArgs) Handles DatabaseConversionBackgroundWorker.RunWorkerCompleted
         If e.Error IsNot Nothing Then
             Application.UseWaitCursor = False
-            Utilities.ReportException(e.Error, Me, "")
+            Utilities.ReportException(e.Error, Me)
             Return
         End If
 
