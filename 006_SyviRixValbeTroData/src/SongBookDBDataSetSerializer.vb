@@ -17,7 +17,8 @@ Public NotInheritable Class SongBookDBDataSetSerializer
         Dim result As SongBookDBDataSet
         Using tempFile As New FileStream(tempFileName, FileMode.Open)
 
-            Dim fo As New BinaryFormatter
+            ' Only the types a song book is written with may be read back.
+            Dim fo As New BinaryFormatter With {.Binder = New SongBookBinder}
 
             result = CType(fo.Deserialize(tempFile), SongBookDBDataSet)
             tempFile.Close()
@@ -45,4 +46,14 @@ Public NotInheritable Class SongBookDBDataSetSerializer
         End Using
         My.Computer.FileSystem.DeleteFile(tempFileName)
     End Sub
+
+    Private NotInheritable Class SongBookBinder
+        Inherits System.Runtime.Serialization.SerializationBinder
+        Public Overrides Function BindToType(ByVal assemblyName As String, ByVal typeName As String) As Type
+            For Each songBookType As Type In New Type() {GetType(SongBookDBDataSet), GetType(Version), GetType(System.Data.SerializationFormat), GetType(System.Data.SchemaSerializationMode)}
+                If songBookType.FullName = typeName Then Return songBookType
+            Next
+            Throw New System.Runtime.Serialization.SerializationException(String.Format("'{0}' is not part of a song book.", typeName))
+        End Function
+    End Class
 End Class

@@ -41,4 +41,18 @@ Public Class SongBookFileTests
         Assert.Equal("Test Song Book", loaded.SongBookSettings.GetSettingValue("SongBookTitle", ""))
     End Sub
 
+    ''' <summary>An older (sb) file that holds anything but a song book is refused before it is built.</summary>
+    <Fact>
+    Public Sub OlderFileHoldingAnotherTypeIsRefused()
+        Dim file As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString() & ".sb")
+        Using data As New MemoryStream, zip As New Ionic.Zip.ZipFile
+            Call New Runtime.Serialization.Formatters.Binary.BinaryFormatter().Serialize(data, New Collections.ArrayList From {"Queen"})
+            data.Position = 0
+            zip.AddEntry("list.psb", data)
+            zip.Save(file)
+        End Using
+        Assert.Throws(Of Runtime.Serialization.SerializationException)(Function() SongBookDBDataSetSerializer.GetDeserializedSongBookDBDataSet(file))
+        IO.File.Delete(file)
+    End Sub
+
 End Class
