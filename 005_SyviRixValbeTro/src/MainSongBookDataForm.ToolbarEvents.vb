@@ -618,9 +618,9 @@ Partial Public Class MainSongBookDataForm
 
     ''' <summary>
     ''' Runs on every kind of disc list change, not only additions. It updates the count caption,
-    ''' refreshes control state, rebuilds the quick-select list and sets Position to e.NewIndex. For
-    ''' example, an added disc at index 7 becomes the current disc. Last, it refreshes the disc
-    ''' number text box's error message.
+    ''' refreshes control state, rebuilds the quick-select list and, for an addition, sets Position
+    ''' to e.NewIndex. For example, an added disc at index 7 becomes the current disc. Last, it
+    ''' refreshes the disc number text box's error message.
     ''' </summary>
     Private Sub DiscsBindingSource_ListChanged(ByVal sender As Object, _
             ByVal e As System.ComponentModel.ListChangedEventArgs) _
@@ -646,7 +646,7 @@ Partial Public Class MainSongBookDataForm
         If e.ListChangedType = ListChangedType.ItemAdded AndAlso Not TypeOf SongsByDiscBindingSource.List Is DataView Then DiscsBindingSource.ResetBindings(False)
 
         ' When we add a disc, we need to switch to that disc
-        DiscsBindingSource.Position = e.NewIndex
+        If e.ListChangedType = ListChangedType.ItemAdded Then DiscsBindingSource.Position = e.NewIndex
 
         ' Write error status
         SetOrClearDiscNumberTextBoxErrorMessage()

@@ -121,6 +121,9 @@ Public Class EditJobsTests
         Assert.Equal("Song 1,Song 2,Song 3", Titles(_Form.SongsUltraGrid))
         Click(nav, "MoveLast") : Click(nav, "MovePrevious")
         Assert.Equal("SC8101", _Form.DiscNumberTextBox.Text)
+        ' A change to another disc, as Synchronize All's folder rename makes, leaves this one in view.
+        Book.Discs(0).AlbumTitle = "Changed" : Application.DoEvents()
+        Assert.Equal("SC8101", _Form.DiscNumberTextBox.Text)
 
         ShowView("SongView")
         Assert.Equal("Song 1,Song 2,Song 2,Song 3,Song 3,Song 3,Song 4,Song 4,Song 5", Titles(_Form.AllSongsUltraGrid))
