@@ -468,9 +468,9 @@ Private _SongData As SongBookDBDataSet
             If songs.Count > 0 Then messenger.Show()
             For Each songItem As SongBookDBDataSet.SongsRow In songs
                 Try
-                    ' Songs with no disc, or where the disc or song lacks a path, are skipped
-                    ' without advancing the progress count.
-                    If songItem.DiscsRow Is Nothing Then
+                    ' Deleted songs, songs with no disc, or where the disc or song lacks a path,
+                    ' are skipped without advancing the progress count.
+                    If songItem.RowState = DataRowState.Deleted OrElse songItem.DiscsRow Is Nothing Then
                         Continue For
                     End If
                     If songItem.DiscsRow.IsCompletePathNull OrElse songItem.IsFileNamePathNull Then
