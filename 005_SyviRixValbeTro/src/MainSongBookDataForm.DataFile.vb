@@ -331,17 +331,17 @@ Partial Public Class MainSongBookDataForm
 
     ''' <summary>
     ''' Uses the same one-level SplitContainer search as PerformClipboardAction. Returns Nothing
-    ''' when the focused control is none of the recognised editor types.
+    ''' when the focused control is none of the recognised editor types, or is not a text box.
     ''' </summary>
     Private Function GetActualActiveTextEditorEditControl() As TextBox
         If TypeOf Me.ActiveControl Is SplitContainer Then
             Dim activeContainer As SplitContainer = CType(Me.ActiveControl, SplitContainer)
             If TypeOf activeContainer.ActiveControl Is UltraFormattedTextEditorBase Then
-                Return CType(activeContainer.ActiveControl, TextBox)
+                Return TryCast(activeContainer.ActiveControl, TextBox)
             End If
             Return Nothing
         ElseIf TypeOf Me.ActiveControl Is UltraFormattedTextEditor Then
-            Return CType(Me.ActiveControl, TextBox)
+            Return TryCast(Me.ActiveControl, TextBox)
         ElseIf TypeOf Me.ActiveControl Is EmbeddableTextBox Then
             Return CType(Me.ActiveControl, TextBox)
         Else
