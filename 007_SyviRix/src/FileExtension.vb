@@ -96,6 +96,7 @@ Public Class FileExtension
   Implements IEquatable(Of FileExtension).Equals
     ' String equality here is ordinal and case-sensitive on the extension alone, so ".MP3" and
     ' ".mp3" differ, while ".mp3" as Music equals ".mp3" as Video.
+    If other Is Nothing Then Return False
     Return Object.Equals(other._Extension, Me._Extension)
   End Function
 
@@ -120,10 +121,12 @@ Public Class FileExtension
   End Function
 
   Public Shared Operator =(ByVal left As FileExtension, ByVal right As FileExtension) As Boolean
+    If left Is Nothing Then Return right Is Nothing
     Return left.Equals(right)
   End Operator
 
   Public Shared Operator <>(ByVal left As FileExtension, ByVal right As FileExtension) As Boolean
+    If left Is Nothing Then Return right IsNot Nothing
     Return Not left.Equals(right)
   End Operator
 

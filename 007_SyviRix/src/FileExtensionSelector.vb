@@ -258,8 +258,8 @@ Public Class FileExtensionSelector
                 frm.SetHelpFileAndTopic(_HelpFileName, _HelpTopicID)
             End If
             If frm.ShowDialog() = Windows.Forms.DialogResult.OK Then
-                ' Save the data to CSV and update the extensions
-                _Extensions.SaveToCsv(_DataFileName)
+                ' Save the data to CSV, when SetDataFileName named one, and update the extensions
+                If Not String.IsNullOrEmpty(_DataFileName) Then _Extensions.SaveToCsv(_DataFileName)
                 ConfigureToolTips()
             End If
         End Using
