@@ -52,6 +52,12 @@ namespace SyviRix.ApplicationFramework.VirtualStorage.Tests
                 WriteListReadDelete(connection);
             }
             Assert.Equal(new[] { Path.Combine(m_Folder, "docs") }, Directory.GetFileSystemEntries(m_Folder));
+
+            File.WriteAllText(Path.Combine(m_Folder, "100% Hits.txt"), "a");
+            using (VirtualStorageConnection connection = new VirtualStorageConnection("provider=FILE;rootPath=" + m_Folder))
+            {
+                Assert.Contains("/100% Hits.txt", connection.List("/").Select(e => e.VirtualPath));
+            }
         }
 
         [Fact]

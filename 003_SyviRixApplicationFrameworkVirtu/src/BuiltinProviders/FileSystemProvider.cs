@@ -357,11 +357,11 @@ namespace SyviRix.ApplicationFramework.VirtualStorage.BuiltinProviders
         {
             Uri uri = new Uri(path);
             Uri relativeUri = new Uri(m_RootPath.TrimEnd(Path.DirectorySeparatorChar) + Path.DirectorySeparatorChar);
-            // MakeRelativeUri returns forward slashes and encodes spaces as %20; the next line
-            // turns %20 back into spaces.
+            // MakeRelativeUri returns forward slashes and escapes characters such as spaces (%20)
+            // and percent signs (%25); the next line unescapes them.
             string relativePath = relativeUri.MakeRelativeUri(uri).ToString();
 
-            return @"/" + relativePath.Replace(@"\", @"/").Replace("%20", " ") +
+            return @"/" + Uri.UnescapeDataString(relativePath.Replace(@"\", @"/")) +
                 (isFolder ? @"/" : string.Empty);
         }
 
