@@ -51,6 +51,11 @@ Friend Class FindAndReplaceForm
     ''' whether to rerun the last search.
     ''' </summary>
     Private m_Purpose As FormPurpose
+    ''' <summary>
+    ''' Where IsTextFound found the whole word it reported, so the selection is put there; 0 for
+    ''' any other search.
+    ''' </summary>
+    Private m_FoundTextStart As Integer
 
 #End Region
 
@@ -739,12 +744,13 @@ Friend Class FindAndReplaceForm
 
     ''' <summary>
     ''' IsTextFound decides whether there is a match. The selection then begins at the first
-    ''' occurrence, using an ordinal comparison that ignores case unless Match Case is checked.
+    ''' occurrence from where a whole word was found, using an ordinal comparison that ignores
+    ''' case unless Match Case is checked.
     ''' </summary>
     Private Function FindSearchTextInTextBox(ByVal textBox As Infragistics.Win.UltraWinEditors.UltraTextEditor, ByVal searchText As String) As Boolean
         If IsTextFound(textBox.Text, searchText) Then
             textBox.Focus()
-            textBox.SelectionStart = textBox.Text.IndexOf(searchText, 0, CType(IIf(MatchCaseCheckEditor.Checked, System.StringComparison.Ordinal, System.StringComparison.OrdinalIgnoreCase), StringComparison))
+            textBox.SelectionStart = textBox.Text.IndexOf(searchText, m_FoundTextStart, CType(IIf(MatchCaseCheckEditor.Checked, System.StringComparison.Ordinal, System.StringComparison.OrdinalIgnoreCase), StringComparison))
             textBox.SelectionLength = searchText.Length
             ' Pending window messages are processed so the focus change and highlighted selection
             ' appear before control returns to the dialog.
@@ -809,7 +815,7 @@ Friend Class FindAndReplaceForm
                             ' When the cell cannot enter edit mode, the scan goes on to the next
                             ' cell instead of reporting a match it cannot select.
                             If grid.ActiveCell.IsInEditMode Then
-                                .SelStart = .Value.ToString.IndexOf(searchText, 0, CType(IIf(MatchCaseCheckEditor.Checked, System.StringComparison.Ordinal, System.StringComparison.OrdinalIgnoreCase), StringComparison))
+                                .SelStart = .Value.ToString.IndexOf(searchText, m_FoundTextStart, CType(IIf(MatchCaseCheckEditor.Checked, System.StringComparison.Ordinal, System.StringComparison.OrdinalIgnoreCase), StringComparison))
                                 .SelLength = searchText.Length
                                 Application.DoEvents()
                                 Return True
@@ -832,6 +838,7 @@ Friend Class FindAndReplaceForm
     ''' must be bounded by the text edges or by one of the listed punctuation characters.
     ''' </summary>
     Private Function IsTextFound(ByVal textToSearch As String, ByVal textToFind As String) As Boolean
+        m_FoundTextStart = 0
         Dim searchString, compareString As String
         compareString = CType(IIf(MatchCaseCheckEditor.Checked, textToSearch, textToSearch.ToLower), String)
         searchString = CType(IIf(MatchCaseCheckEditor.Checked, textToFind, textToFind.ToLower), String)
@@ -846,20 +853,24 @@ Friend Class FindAndReplaceForm
                 'Test for beginning of the text or end of the text
             ElseIf compareString.StartsWith(searchString) Then
                 ' A match at the start must be followed by a boundary. Searching "love" in "love
-                ' me" gives ' ', so True; in "lovely" it gives 'l', so False.
+                ' me" gives ' ', so True; in "lovely" it gives 'l', so the match is blotted out
+                ' (the text keeps its length) and the text is searched again for a later one.
                 Dim charString As String = compareString.Substring(searchString.Length, 1)
                 If charString.IndexOfAny(punctuation) >= 0 Then
                     Return True
                 Else
-                    Return False
+                    Mid(compareString, 1, 1) = ChrW(&H2588)
+                    Return IsTextFound(compareString, searchString)
                 End If
 
             ElseIf compareString.EndsWith(searchString) Then
-                Dim charString As String = compareString.Substring(compareString.IndexOf(searchString) - 1, 1)
+                Dim charString As String = compareString.Substring(compareString.Length - searchString.Length - 1, 1)
                 If charString.IndexOfAny(punctuation) >= 0 Then
+                    m_FoundTextStart = compareString.Length - searchString.Length
                     Return True
                 Else
-                    Return False
+                    Mid(compareString, compareString.Length - searchString.Length + 1, 1) = ChrW(&H2588)
+                    Return IsTextFound(compareString, searchString)
                 End If
 
 
@@ -870,9 +881,11 @@ Friend Class FindAndReplaceForm
                 Dim secondCharString As String = compareString.Substring(compareString.IndexOf(searchString) + searchString.Length, 1)
 
                 If firstCharString.IndexOfAny(punctuation) >= 0 AndAlso secondCharString.IndexOfAny(punctuation) >= 0 Then
+                    m_FoundTextStart = compareString.IndexOf(searchString)
                     Return True
                 Else
-                    Return False
+                    Mid(compareString, compareString.IndexOf(searchString) + 1, 1) = ChrW(&H2588)
+                    Return IsTextFound(compareString, searchString)
                 End If
 
             Else

@@ -115,6 +115,22 @@ Public Class FindAndTextToolsTests
         Assert.Equal("love", _Main.RemarksTextBox.SelectedText)
     End Sub
 
+    ''' <summary>Whole Words passes over the term inside a longer word and finds it standing alone.</summary>
+    <Fact>
+    Public Sub FindWholeWordsPassesOverTheTermInsideLongerWords()
+        _Main.DiscsBindingSource.Position = 2
+        _Main.RemarksTextBox.Text = "glove love"
+        Dim find As FindAndReplaceForm = ClickTool("Find")
+        find.SearchDirectionUltraCombo.Value = FindAndReplaceForm.SearchDirection.Down
+        find.FindWholeWordsOnlyCheckEditor.Checked = True
+        find.FindWhatUltraComboEditor.Text = "love"
+
+        find.FindNextButton.PerformClick()
+
+        Assert.Equal(6, _Main.RemarksTextBox.SelectionStart)
+        Assert.Equal("love", _Main.RemarksTextBox.SelectedText)
+    End Sub
+
     ''' <summary>Replace All replaces each match once, also when the replacement holds the search text.</summary>
     <Fact>
     Public Sub ReplaceAllEndsWhenTheReplacementHoldsTheSearchText()
